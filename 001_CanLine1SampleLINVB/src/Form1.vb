@@ -88,8 +88,8 @@ Public Class Form1
         txbRx_D7.Text = ""
 
         Dim ConfLin As New CLN1.LIN_CONFIG
-        ConfLin.BaudRate = CLN1.LIN_RATE.LIN_BAUD_9600
-        ConfLin.PullUpp = CLN1.LIN_PULLUP.LIN_PULL_UP_OFF
+        ConfLin.BaudRate = CLN1.LIN_RATE._9600
+        ConfLin.PullUpp = CLN1.LIN_PULLUP.OFF
         If Cl1.LinSetConfig(ConfLin) <> 0 Then
             MessageBox.Show("Run Error" & vbCrLf & "Set LIN Config Error", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Exit Sub
@@ -113,13 +113,13 @@ Public Class Form1
     Private Sub timer1_Tick(sender As Object, e As EventArgs) Handles timer1.Tick
 
         ' Any status other than these three leaves the previous text and colour unchanged.
-        If Cl1.LinStatus = CLN1.LIN_STATUS.LIN_STS_OFFLINE Then
+        If Cl1.LinStatus = CLN1.LIN_STATUS.BUSOFF Then
             txbLinStatus.Text = "Offline"
             txbLinStatus.BackColor = Color.White
-        ElseIf Cl1.LinStatus = CLN1.LIN_STATUS.LIN_STS_ONLINE Then
+        ElseIf Cl1.LinStatus = CLN1.LIN_STATUS.BUSON Then
             txbLinStatus.Text = "Online"
             txbLinStatus.BackColor = Color.Lime
-        ElseIf Cl1.LinStatus = CLN1.LIN_STATUS.LIN_STS_TX_ERROR Then
+        ElseIf Cl1.LinStatus = CLN1.LIN_STATUS.TX_ERROR Then
             txbLinStatus.Text = "Tx Error"
             txbLinStatus.BackColor = Color.Red
         End If
@@ -133,7 +133,7 @@ Public Class Form1
 
             For Each LinRxMsgData In LinRxMsgs
 
-                If LinRxMsgData.Type = CLN1.LIN_MSG_TYPE.LIN_TYPE_RECV_MESS Then
+                If LinRxMsgData.Type = CLN1.LIN_RX_MSG_TYPE.RECIEVD Then
 
                     txbRx_ID.Text = LinRxMsgData.Id.ToString("X2")
                     txbRx_DLC.Text = LinRxMsgData.Dlc.ToString()
@@ -149,24 +149,24 @@ Public Class Form1
                     ' Cleared first so an unmatched status shows blank instead of the previous
                     ' frame's status.
                     txbRx_Stat.Text = ""
-                    If LinRxMsgData.Status = CLN1.LIN_RX_MSG_STATUS.LIN_RX_STS_OK Then
-                        If LinRxMsgData.SumType = CLN1.LIN_SUM_TYPE.ENUM_LIN_SUM_TYPE_CLASSIC Then
+                    If LinRxMsgData.Status = CLN1.LIN_RX_MSG_STATUS.SUCCESS Then
+                        If LinRxMsgData.SumType = CLN1.LIN_SUM_TYPE.CLASSIC Then
                             txbRx_Stat.Text = "Classic"
-                        ElseIf LinRxMsgData.SumType = CLN1.LIN_SUM_TYPE.ENUM_LIN_SUM_TYPE_ENHANCED Then
+                        ElseIf LinRxMsgData.SumType = CLN1.LIN_SUM_TYPE.ENHANCED Then
                             txbRx_Stat.Text = "Enhanced"
                         End If
-                    ElseIf LinRxMsgData.Status = CLN1.LIN_RX_MSG_STATUS.LIN_RX_STS_NO_RESPONSE Then
+                    ElseIf LinRxMsgData.Status = CLN1.LIN_RX_MSG_STATUS.TIME_OUT Then
                         txbRx_Stat.Text = "No Response"
-                    ElseIf LinRxMsgData.Status = CLN1.LIN_RX_MSG_STATUS.LIN_RX_STS_CHKSUM_ERR Then
+                    ElseIf LinRxMsgData.Status = CLN1.LIN_RX_MSG_STATUS.SUM_ERROR Then
                         txbRx_Stat.Text = "Sum Error"
-                    ElseIf LinRxMsgData.Status = CLN1.LIN_RX_MSG_STATUS.LIN_RX_STS_PARITY_ERR Then
+                    ElseIf LinRxMsgData.Status = CLN1.LIN_RX_MSG_STATUS.PARITY_ERROR Then
                         txbRx_Stat.Text = "Parity Error"
                     End If
 
                     RxCount += 1
                     txbRxCount.Text = RxCount.ToString
 
-                ElseIf LinRxMsgData.Type = CLN1.LIN_MSG_TYPE.LIN_TYPE_TRANSM_MESS Then
+                ElseIf LinRxMsgData.Type = CLN1.LIN_RX_MSG_TYPE.SENT Then
 
                     txbTxCmp_ID.Text = LinRxMsgData.Id.ToString("X2")
                     txbTxCmp_DLC.Text = LinRxMsgData.Dlc.ToString()
@@ -180,17 +180,17 @@ Public Class Form1
                     txbTxCmp_D7.Text = LinRxMsgData.Data(7).ToString("X2")
 
                     txbTxCmp_Stat.Text = ""
-                    If LinRxMsgData.Status = CLN1.LIN_RX_MSG_STATUS.LIN_RX_STS_OK Then
-                        If LinRxMsgData.SumType = CLN1.LIN_SUM_TYPE.ENUM_LIN_SUM_TYPE_CLASSIC Then
+                    If LinRxMsgData.Status = CLN1.LIN_RX_MSG_STATUS.SUCCESS Then
+                        If LinRxMsgData.SumType = CLN1.LIN_SUM_TYPE.CLASSIC Then
                             txbTxCmp_Stat.Text = "Classic"
-                        ElseIf LinRxMsgData.SumType = CLN1.LIN_SUM_TYPE.ENUM_LIN_SUM_TYPE_ENHANCED Then
+                        ElseIf LinRxMsgData.SumType = CLN1.LIN_SUM_TYPE.ENHANCED Then
                             txbTxCmp_Stat.Text = "Enhanced"
                         End If
-                    ElseIf LinRxMsgData.Status = CLN1.LIN_RX_MSG_STATUS.LIN_RX_STS_NO_RESPONSE Then
+                    ElseIf LinRxMsgData.Status = CLN1.LIN_RX_MSG_STATUS.TIME_OUT Then
                         txbTxCmp_Stat.Text = "No Response"
-                    ElseIf LinRxMsgData.Status = CLN1.LIN_RX_MSG_STATUS.LIN_RX_STS_CHKSUM_ERR Then
+                    ElseIf LinRxMsgData.Status = CLN1.LIN_RX_MSG_STATUS.SUM_ERROR Then
                         txbTxCmp_Stat.Text = "Sum Error"
-                    ElseIf LinRxMsgData.Status = CLN1.LIN_RX_MSG_STATUS.LIN_RX_STS_PARITY_ERR Then
+                    ElseIf LinRxMsgData.Status = CLN1.LIN_RX_MSG_STATUS.PARITY_ERROR Then
                         txbTxCmp_Stat.Text = "Parity Error"
                     End If
 
@@ -211,7 +211,7 @@ Public Class Form1
     Private Sub button3_Click(sender As Object, e As EventArgs) Handles button3.Click
 
         ' Only Offline is rejected, so sending is still allowed in the Tx Error state.
-        If Cl1.LinStatus = CLN1.LIN_STATUS.LIN_STS_OFFLINE Then
+        If Cl1.LinStatus = CLN1.LIN_STATUS.BUSOFF Then
             MessageBox.Show("Cannot transmit while offline." & vbCrLf & "Press Run to go online before transmitting.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Exit Sub
         End If
@@ -232,7 +232,7 @@ Public Class Form1
         LinTxMsg.Data(5) = Convert.ToByte(txbTx_D5.Text, 16)
         LinTxMsg.Data(6) = Convert.ToByte(txbTx_D6.Text, 16)
         LinTxMsg.Data(7) = Convert.ToByte(txbTx_D7.Text, 16)
-        LinTxMsg.SumType = If(cmbTx_SumType.Text = "Classic", CLN1.LIN_SUM_TYPE.ENUM_LIN_SUM_TYPE_CLASSIC, CLN1.LIN_SUM_TYPE.ENUM_LIN_SUM_TYPE_ENHANCED)
+        LinTxMsg.SumType = If(cmbTx_SumType.Text = "Classic", CLN1.LIN_SUM_TYPE.CLASSIC, CLN1.LIN_SUM_TYPE.ENHANCED)
 
         If Cl1.LinSingleSend(LinTxMsg) <> 0 Then
             MessageBox.Show("LIN transmission error", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -243,7 +243,7 @@ Public Class Form1
 
     Private Sub button4_Click(sender As Object, e As EventArgs) Handles button4.Click
 
-        If Cl1.LinStatus = CLN1.LIN_STATUS.LIN_STS_OFFLINE Then
+        If Cl1.LinStatus = CLN1.LIN_STATUS.BUSOFF Then
             MessageBox.Show("Cannot transmit while offline." & vbCrLf & "Press Run to go online before transmitting.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Exit Sub
         End If
@@ -260,7 +260,7 @@ Public Class Form1
         LinTxMsg.Data(5) = Convert.ToByte(txbCycTx_D5.Text, 16)
         LinTxMsg.Data(6) = Convert.ToByte(txbCycTx_D6.Text, 16)
         LinTxMsg.Data(7) = Convert.ToByte(txbCycTx_D7.Text, 16)
-        LinTxMsg.SumType = If(txbCycTx_SumType.Text = "Classic", CLN1.LIN_SUM_TYPE.ENUM_LIN_SUM_TYPE_CLASSIC, CLN1.LIN_SUM_TYPE.ENUM_LIN_SUM_TYPE_ENHANCED)
+        LinTxMsg.SumType = If(txbCycTx_SumType.Text = "Classic", CLN1.LIN_SUM_TYPE.CLASSIC, CLN1.LIN_SUM_TYPE.ENHANCED)
 
         If rdoMaster1.Checked Then
             ' The cycle/time value is used only for master boxes. MaxLength 4 limits it to 9999
@@ -280,7 +280,7 @@ Public Class Form1
 
     Private Sub button9_Click(sender As Object, e As EventArgs) Handles button9.Click
 
-        If Cl1.LinStatus = CLN1.LIN_STATUS.LIN_STS_OFFLINE Then
+        If Cl1.LinStatus = CLN1.LIN_STATUS.BUSOFF Then
             MessageBox.Show("Cannot transmit while offline." & vbCrLf & "Press Run to go online before transmitting.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Exit Sub
         End If

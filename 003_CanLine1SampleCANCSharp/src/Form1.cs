@@ -89,7 +89,7 @@ namespace CanLine1_Sample_CAN_CSharp
         private void button1_Click(object sender, EventArgs e)
         {
 
-            if (Cl1.Open() != CLN1.CLN1_RESULT.OK)
+            if (Cl1.Open() != CLN1.CL_RETURN.OK)
             {
                 MessageBox.Show("USB Driver Open Error", "Error",
                                     MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1);
@@ -152,7 +152,7 @@ namespace CanLine1_Sample_CAN_CSharp
                     }
                 }
                 
-                if (Cl1.CanSetIdFilter(CLN1.CAN_CH.CH1, id1Filter) != CLN1.CLN1_RESULT.OK)
+                if (Cl1.CanSetIdFilter(CLN1.CAN_CH.CH1, id1Filter) != CLN1.CL_RETURN.OK)
                 {
                     MessageBox.Show("Run Error" + Environment.NewLine + "CAN1 Set ID Filetr Error", "Error",
                                         MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1);
@@ -194,7 +194,7 @@ namespace CanLine1_Sample_CAN_CSharp
                     }
                 }
                 
-                if (Cl1.CanSetIdFilter(CLN1.CAN_CH.CH2, id2Filter) != CLN1.CLN1_RESULT.OK)
+                if (Cl1.CanSetIdFilter(CLN1.CAN_CH.CH2, id2Filter) != CLN1.CL_RETURN.OK)
                 {
                     MessageBox.Show("Run Error" + Environment.NewLine + "CAN2 Set ID Filetr Error", "Error",
                                         MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1);
@@ -207,9 +207,9 @@ namespace CanLine1_Sample_CAN_CSharp
             CLN1.CAN_CONFIG canConf = new CLN1.CAN_CONFIG();
             canConf.Terminator = CLN1.CAN_TERM.ON;
             canConf.Mode = CLN1.CAN_MODE.NORMAL;
-            canConf.BaudRate = CLN1.CAN_RATE.K500BPS;
-            canConf.SamplePoint = CLN1.CAN_SP.P0750;
-            if (Cl1.CanSetConfig(CLN1.CAN_CH.CH1, canConf) != CLN1.CLN1_RESULT.OK)
+            canConf.BaudRate = CLN1.CAN_RATE._500K;
+            canConf.SamplePoint = CLN1.CAN_SP._70Per;
+            if (Cl1.CanSetConfig(CLN1.CAN_CH.CH1, canConf) != CLN1.CL_RETURN.OK)
             {
                 MessageBox.Show("Run Error" + Environment.NewLine + "CAN1 Set Config Error", "Error",
                                     MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1);
@@ -220,14 +220,14 @@ namespace CanLine1_Sample_CAN_CSharp
                 // same settings even if CanSetConfig changed nothing.
                 canConf.Terminator = CLN1.CAN_TERM.ON;
                 canConf.Mode = CLN1.CAN_MODE.NORMAL;
-                canConf.BaudRate = CLN1.CAN_RATE.K500BPS;
-                canConf.SamplePoint = CLN1.CAN_SP.P0750;
-                if (Cl1.CanSetConfig(CLN1.CAN_CH.CH2, canConf) != CLN1.CLN1_RESULT.OK)
+                canConf.BaudRate = CLN1.CAN_RATE._500K;
+                canConf.SamplePoint = CLN1.CAN_SP._70Per;
+                if (Cl1.CanSetConfig(CLN1.CAN_CH.CH2, canConf) != CLN1.CL_RETURN.OK)
                 {
                     MessageBox.Show("Run Error" + Environment.NewLine + "CAN2 Set Config Error", "Error",
                                         MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1);
                 }
-                else if (Cl1.CanStart(CLN1.CAN_CH_EX.BOTH) != CLN1.CLN1_RESULT.OK)
+                else if (Cl1.CanStart(CLN1.CAN_CH_EX.ALL) != CLN1.CL_RETURN.OK)
                 {
                     MessageBox.Show("Run Error" + Environment.NewLine + "CAN Start Error", "Error",
                                         MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1);
@@ -240,7 +240,7 @@ namespace CanLine1_Sample_CAN_CSharp
         /// </summary>
         private void button2_Click(object sender, EventArgs e)
         {
-            Cl1.CanStop(CLN1.CAN_CH_EX.BOTH);
+            Cl1.CanStop(CLN1.CAN_CH_EX.ALL);
             if (Cl1.IsOpen)
                 Cl1.Close();
         }
@@ -282,38 +282,38 @@ namespace CanLine1_Sample_CAN_CSharp
             // place.
             switch (Cl1.Can1Status)
             {
-                case CLN1.CAN_STATUS.OFFLINE : 
+                case CLN1.CAN_STATUS.BUSOFF : 
                     txbCan1Status.Text = "Offline";  
                     txbCan1Status.BackColor = System.Drawing.Color.White; 
                     break;
-                case CLN1.CAN_STATUS.ONLINE : 
+                case CLN1.CAN_STATUS.BUSON : 
                     txbCan1Status.Text = "Online";
                     txbCan1Status.BackColor = System.Drawing.Color.Lime; 
                     break;
-                case CLN1.CAN_STATUS.ERROR : 
+                case CLN1.CAN_STATUS.ERR_BUSOFF : 
                     txbCan1Status.Text = "Error"; 
                     txbCan1Status.BackColor = System.Drawing.Color.Red; 
                     break;
-                case CLN1.CAN_STATUS.ERROR_PASSIVE : 
+                case CLN1.CAN_STATUS.ERR_PASIVE : 
                     txbCan1Status.Text = "Error Passive";
                     txbCan1Status.BackColor = System.Drawing.Color.Yellow; 
                     break;
             }
             switch (Cl1.Can2Status)
             {
-                case CLN1.CAN_STATUS.OFFLINE : 
+                case CLN1.CAN_STATUS.BUSOFF : 
                     txbCan2Status.Text = "Offline"; 
                     txbCan2Status.BackColor = System.Drawing.Color.White; 
                     break;
-                case CLN1.CAN_STATUS.ONLINE: 
+                case CLN1.CAN_STATUS.BUSON: 
                     txbCan2Status.Text = "Online"; 
                     txbCan2Status.BackColor = System.Drawing.Color.Lime; 
                     break;
-                case CLN1.CAN_STATUS.ERROR : 
+                case CLN1.CAN_STATUS.ERR_BUSOFF : 
                     txbCan2Status.Text = "Error"; 
                     txbCan2Status.BackColor = System.Drawing.Color.Red; 
                     break;
-                case CLN1.CAN_STATUS.ERROR_PASSIVE : 
+                case CLN1.CAN_STATUS.ERR_PASIVE : 
                     txbCan2Status.Text = "Error Passive"; 
                     txbCan2Status.BackColor = System.Drawing.Color.Yellow; 
                     break;
@@ -330,9 +330,9 @@ namespace CanLine1_Sample_CAN_CSharp
                 // sent one stay on screen. Each one still adds to its counter.
                 foreach (var item in rxMsgList)
                 {
-                    if (item.Type == CLN1.CAN_MSG_TYPE.RECEIVE || item.Type == CLN1.CAN_MSG_TYPE.RECEIVE_CH2)
+                    if (item.Type == CLN1.CAN_RX_MSG_TYPE.CAN1_RECIEVD || item.Type == CLN1.CAN_RX_MSG_TYPE.CAN2_RECIEVD)
                     {
-                        txbRx_Ch.Text = (item.Type == CLN1.CAN_MSG_TYPE.RECEIVE) ? "CAN1" : "CAN2";
+                        txbRx_Ch.Text = (item.Type == CLN1.CAN_RX_MSG_TYPE.CAN1_RECIEVD) ? "CAN1" : "CAN2";
                         // "X3" prints at least three hex digits, so 0x7FF shows as "7FF" and 0x5
                         // as "005".
                         txbRx_ID.Text = item.Id.ToString("X3");
@@ -351,9 +351,9 @@ namespace CanLine1_Sample_CAN_CSharp
                         RxCount++;
                         txbRxCount.Text = RxCount.ToString();
                     }
-                    else if (item.Type == CLN1.CAN_MSG_TYPE.SEND || item.Type == CLN1.CAN_MSG_TYPE.SEND_CH2)
+                    else if (item.Type == CLN1.CAN_RX_MSG_TYPE.CAN1_SENT || item.Type == CLN1.CAN_RX_MSG_TYPE.CAN2_SENT)
                     {
-                        txbTxCmp_Ch.Text = (item.Type == CLN1.CAN_MSG_TYPE.SEND) ? "CAN1" : "CAN2";
+                        txbTxCmp_Ch.Text = (item.Type == CLN1.CAN_RX_MSG_TYPE.CAN1_SENT) ? "CAN1" : "CAN2";
                         txbTxCmp_ID.Text = item.Id.ToString("X3");
                         txbTxCmp_DLC.Text = item.Dlc.ToString();
                         txbTxCmp_D0.Text = item.Data[0].ToString("X2");
@@ -388,8 +388,8 @@ namespace CanLine1_Sample_CAN_CSharp
             // Combo index 0/1 is cast straight to CLN1.CAN_CH, so the "CAN1", "CAN2" item order
             // must match CH1, CH2.
             CLN1.CAN_CH can_ch = (CLN1.CAN_CH)cmbTx_Ch.SelectedIndex;
-            if ((can_ch == CLN1.CAN_CH.CH1 && Cl1.Can1Status == CLN1.CAN_STATUS.OFFLINE) ||
-                (can_ch == CLN1.CAN_CH.CH2 && Cl1.Can2Status == CLN1.CAN_STATUS.OFFLINE))
+            if ((can_ch == CLN1.CAN_CH.CH1 && Cl1.Can1Status == CLN1.CAN_STATUS.BUSOFF) ||
+                (can_ch == CLN1.CAN_CH.CH2 && Cl1.Can2Status == CLN1.CAN_STATUS.BUSOFF))
             {
                 MessageBox.Show("Cannot transmit while offline." + Environment.NewLine + "Press Run to go online before transmitting.", "Error",
                                     MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1);
@@ -417,7 +417,7 @@ namespace CanLine1_Sample_CAN_CSharp
             txMsg.Data[5] = Convert.ToByte(txbTx_D5.Text, 16);
             txMsg.Data[6] = Convert.ToByte(txbTx_D6.Text, 16);
             txMsg.Data[7] = Convert.ToByte(txbTx_D7.Text, 16);
-            if (Cl1.CanSingleSend(can_ch, txMsg) != CLN1.CLN1_RESULT.OK)
+            if (Cl1.CanSingleSend(can_ch, txMsg) != CLN1.CL_RETURN.OK)
             {
                 MessageBox.Show("Failed to transmit a single CAN frame", "Error",
                                     MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1);
@@ -431,8 +431,8 @@ namespace CanLine1_Sample_CAN_CSharp
         private void button4_Click(object sender, EventArgs e)
         {
             CLN1.CAN_CH can_ch = (CLN1.CAN_CH)cmbCycTx_Ch.SelectedIndex;
-            if ((can_ch == CLN1.CAN_CH.CH1 && Cl1.Can1Status == CLN1.CAN_STATUS.OFFLINE) ||
-                (can_ch == CLN1.CAN_CH.CH2 && Cl1.Can2Status == CLN1.CAN_STATUS.OFFLINE))
+            if ((can_ch == CLN1.CAN_CH.CH1 && Cl1.Can1Status == CLN1.CAN_STATUS.BUSOFF) ||
+                (can_ch == CLN1.CAN_CH.CH2 && Cl1.Can2Status == CLN1.CAN_STATUS.BUSOFF))
             {
                 MessageBox.Show("Cannot transmit while offline." + Environment.NewLine + "Press Run to go online before transmitting.", "Error",
                                     MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1);
@@ -460,7 +460,7 @@ namespace CanLine1_Sample_CAN_CSharp
             txMsg.Data[7] = Convert.ToByte(txbCycTx_D7.Text, 16);
             // The cycle is in milliseconds, as the "Cycle[ms]" label shows. MaxLength 4 keeps the
             // typed value at 9999 or less.
-            if (Cl1.CanSetSendBox(can_ch, cmbCycTx_BoxNo.SelectedIndex, txMsg, UInt32.Parse(txbCycTx_Interval.Text)) != CLN1.CLN1_RESULT.OK)
+            if (Cl1.CanSetSendBox(can_ch, cmbCycTx_BoxNo.SelectedIndex, txMsg, UInt32.Parse(txbCycTx_Interval.Text)) != CLN1.CL_RETURN.OK)
             {
                 MessageBox.Show("Failed to update CAN Tx box", "Error",
                                     MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1);
@@ -474,8 +474,8 @@ namespace CanLine1_Sample_CAN_CSharp
         private void button5_Click(object sender, EventArgs e)
         {
             CLN1.CAN_CH can_ch = (CLN1.CAN_CH)cmbCycTx2_Ch.SelectedIndex;
-            if ((can_ch == CLN1.CAN_CH.CH1 && Cl1.Can1Status == CLN1.CAN_STATUS.OFFLINE) ||
-                (can_ch == CLN1.CAN_CH.CH2 && Cl1.Can2Status == CLN1.CAN_STATUS.OFFLINE))
+            if ((can_ch == CLN1.CAN_CH.CH1 && Cl1.Can1Status == CLN1.CAN_STATUS.BUSOFF) ||
+                (can_ch == CLN1.CAN_CH.CH2 && Cl1.Can2Status == CLN1.CAN_STATUS.BUSOFF))
             {
                 MessageBox.Show("Cannot transmit while offline." + Environment.NewLine + "Press Run to go online before transmitting.", "Error",
                                     MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1);
@@ -499,7 +499,7 @@ namespace CanLine1_Sample_CAN_CSharp
 
             if (rdoInterval.Checked)
             {
-                if (Cl1.CanStartIntervalSend(can_ch, SendBoxUsedFlg) != CLN1.CLN1_RESULT.OK)
+                if (Cl1.CanStartIntervalSend(can_ch, SendBoxUsedFlg) != CLN1.CL_RETURN.OK)
                 {
                     MessageBox.Show("Failed to start periodic transmission", "Error",
                                         MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1);
@@ -509,7 +509,7 @@ namespace CanLine1_Sample_CAN_CSharp
             {
                 // A repeat count of 0 means endless, as the "※0=Endless" label shows. MaxLength 3
                 // keeps the value at 999 or less, which fits UInt16.
-                if (Cl1.CanStartScheduleSend(can_ch, SendBoxUsedFlg, UInt16.Parse(txbRepeatCount.Text)) != CLN1.CLN1_RESULT.OK)
+                if (Cl1.CanStartScheduleSend(can_ch, SendBoxUsedFlg, UInt16.Parse(txbRepeatCount.Text)) != CLN1.CL_RETURN.OK)
                 {
                     MessageBox.Show("Failed to start scheduled transmission", "Error",
                                         MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1);
@@ -524,7 +524,7 @@ namespace CanLine1_Sample_CAN_CSharp
         private void button6_Click(object sender, EventArgs e)
         {
             CLN1.CAN_CH can_ch = (CLN1.CAN_CH)cmbCycTx2_Ch.SelectedIndex;
-            if (Cl1.CanStopSend(can_ch) != CLN1.CLN1_RESULT.OK)
+            if (Cl1.CanStopSend(can_ch) != CLN1.CL_RETURN.OK)
             {
                 MessageBox.Show("Failed to stop periodic / scheduled transmission", "Error",
                                     MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1);

@@ -117,7 +117,7 @@ Public Class Form1
                 If UInt32TryParseHex(txbCAN1_IdFrom.Text, can1FiltFromID) Then
                     can1Filt.FromID = can1FiltFromID     'Specified value from FromID
                     ' 0x7FF is the highest 11-bit standard ID, which fits IdType 0, the same value
-                    ' the send code sets for CAN_ID_STD.
+                    ' the send code sets for CAN_ID_TYPE.STD.
                     can1Filt.ToID = &H7FF                'Fix ToID value to 0x7FF
                 End If
             ElseIf (txbCAN1_IdFrom.Text = "") AndAlso (txbCAN1_IdTo.Text <> "") Then
@@ -128,7 +128,7 @@ Public Class Form1
                 End If
             End If
 
-            ret = Cl1.CanSetIdFilter(CAN_CH.CAN_CH1, can1Filt)
+            ret = Cl1.CanSetIdFilter(CAN_CH.CH1, can1Filt)
             If ret <> 0 Then
                 'Display error message and exit if the return value cannot be confirmed as 0x00000000
                 MessageBox.Show("Run Error" & vbCrLf & "CAN1 Set ID Filetr Error", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -162,7 +162,7 @@ Public Class Form1
                 End If
             End If
 
-            ret = Cl1.CanSetIdFilter(CAN_CH.CAN_CH2, can2Filt)
+            ret = Cl1.CanSetIdFilter(CAN_CH.CH2, can2Filt)
             If ret <> 0 Then
                 'Display error message and exit if the return value cannot be confirmed as 0x00000000
                 MessageBox.Show("Run Error" & vbCrLf & "CAN2 Set ID Filetr Error", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -171,12 +171,12 @@ Public Class Form1
         End If
 
         can1config = New CAN_CONFIG()
-        can1config.Terminator = CAN_TERM.CAN_TERM_ON         'Enable terminator
-        can1config.Mode = CAN_MODE.CAN_NORM                  'Set to normal mode
-        can1config.BaudRate = CAN_RATE.CAN_500kBPS           'Set baudrate to 500kbps
-        can1config.SamplePoint = CAN_SP.CAN_SP_75            'Set sample point to 75%
+        can1config.Terminator = CAN_TERM.ON         'Enable terminator
+        can1config.Mode = CAN_MODE.NORMAL                  'Set to normal mode
+        can1config.BaudRate = CAN_RATE._500K           'Set baudrate to 500kbps
+        can1config.SamplePoint = CAN_SP._70Per            'Set sample point to 70%
 
-        ret = Cl1.CanSetConfig(CAN_CH.CAN_CH1, can1config)
+        ret = Cl1.CanSetConfig(CAN_CH.CH1, can1config)
         If ret <> 0 Then
             'Display error message and exit if the return value cannot be confirmed as 0x00000000
             MessageBox.Show("Run Error" & vbCrLf & "CAN1 Set Config Error", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -184,14 +184,14 @@ Public Class Form1
         End If
 
         ' The CAN1 structure is reused for CAN2 and refilled with the same values, so both
-        ' channels run at 500 kbps with a 75% sample point. Change both blocks together to keep
+        ' channels run at 500 kbps with a 70% sample point. Change both blocks together to keep
         ' them matched.
-        can1config.Terminator = CAN_TERM.CAN_TERM_ON         'Enable terminator
-        can1config.Mode = CAN_MODE.CAN_NORM                  'Set to normal mode
-        can1config.BaudRate = CAN_RATE.CAN_500kBPS           'Set baudrate to 500kbps
-        can1config.SamplePoint = CAN_SP.CAN_SP_75            'Set sample point to 75%
+        can1config.Terminator = CAN_TERM.ON         'Enable terminator
+        can1config.Mode = CAN_MODE.NORMAL                  'Set to normal mode
+        can1config.BaudRate = CAN_RATE._500K           'Set baudrate to 500kbps
+        can1config.SamplePoint = CAN_SP._70Per            'Set sample point to 70%
 
-        ret = Cl1.CanSetConfig(CAN_CH.CAN_CH2, can1config)
+        ret = Cl1.CanSetConfig(CAN_CH.CH2, can1config)
         If ret <> 0 Then
             'Display error message and exit if the return value cannot be confirmed as 0x00000000
             MessageBox.Show("Run Error" & vbCrLf & "CAN2 Set Config Error", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -200,7 +200,7 @@ Public Class Form1
 
         ' Both channels start only after every filter and config call has returned 0. An earlier
         ' failure exits with the adapter still open, and Stop or closing the form closes it.
-        ret = Cl1.CanStart(CAN_CH_EX.CAN_CH_ALL)
+        ret = Cl1.CanStart(CAN_CH_EX.ALL)
         If ret <> 0 Then
             'Display error message and exit if the return value cannot be confirmed as 0x00000000
             MessageBox.Show("Run Error" & vbCrLf & "CAN Start Error", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -213,7 +213,7 @@ Public Class Form1
 
     'Button for terminating communication with CLN
     Private Sub button2_Click(sender As Object, e As EventArgs) Handles button2.Click
-        Cl1.CanStop(CAN_CH_EX.CAN_CH_ALL)       'Stop CAN communication
+        Cl1.CanStop(CAN_CH_EX.ALL)       'Stop CAN communication
         If Cl1.IsOpen Then
             Cl1.Close()                         'Close CLN1 if in the open state
         End If
@@ -248,38 +248,38 @@ Public Class Form1
         '## CAN状態表示
         '##############################################################################
         ' CAN1状態
-        If Cl1.Can1Status = CAN_STATUS.CAN_STS_OFFLINE Then
+        If Cl1.Can1Status = CAN_STATUS.BUSOFF Then
             'Offline
             txbCan1Status.Text = "Offline"
             txbCan1Status.BackColor = Color.White
-        ElseIf Cl1.Can1Status = CAN_STATUS.CAN_STS_ONLINE Then
+        ElseIf Cl1.Can1Status = CAN_STATUS.BUSON Then
             'Online 
             txbCan1Status.Text = "Online"
             txbCan1Status.BackColor = Color.Lime
-        ElseIf Cl1.Can1Status = CAN_STATUS.CAN_STS_BUS_ERROR Then
+        ElseIf Cl1.Can1Status = CAN_STATUS.ERR_BUSOFF Then
             'Bus error
             txbCan1Status.Text = "Error"
             txbCan1Status.BackColor = Color.Red
-        ElseIf Cl1.Can1Status = CAN_STATUS.CAN_STS_ERROR_PASSIVE Then
+        ElseIf Cl1.Can1Status = CAN_STATUS.ERR_PASIVE Then
             'Error passive
             txbCan1Status.Text = "Error Passive"
             txbCan1Status.BackColor = Color.Yellow
         End If
 
         ' CAN2状態
-        If Cl1.Can2Status = CAN_STATUS.CAN_STS_OFFLINE Then
+        If Cl1.Can2Status = CAN_STATUS.BUSOFF Then
             'Offline
             txbCan2Status.Text = "Offline"
             txbCan2Status.BackColor = Color.White
-        ElseIf Cl1.Can2Status = CAN_STATUS.CAN_STS_ONLINE Then
+        ElseIf Cl1.Can2Status = CAN_STATUS.BUSON Then
             'Online 
             txbCan2Status.Text = "Online"
             txbCan2Status.BackColor = Color.Lime
-        ElseIf Cl1.Can2Status = CAN_STATUS.CAN_STS_BUS_ERROR Then
+        ElseIf Cl1.Can2Status = CAN_STATUS.ERR_BUSOFF Then
             'Bus error
             txbCan2Status.Text = "Error"
             txbCan2Status.BackColor = Color.Red
-        ElseIf Cl1.Can2Status = CAN_STATUS.CAN_STS_ERROR_PASSIVE Then
+        ElseIf Cl1.Can2Status = CAN_STATUS.ERR_PASIVE Then
             'Error passive
             txbCan2Status.Text = "Error Passive"
             txbCan2Status.BackColor = Color.Yellow
@@ -308,11 +308,11 @@ Public Class Form1
 
 
                 ' Check the message type
-                If value.Type = CAN_MSG_TYPE.CAN1_RX_MSG Or value.Type = CAN_MSG_TYPE.CAN2_RX_MSG Then
+                If value.Type = CAN_RX_MSG_TYPE.CAN1_RECIEVD Or value.Type = CAN_RX_MSG_TYPE.CAN2_RECIEVD Then
                     ' Process for reception message
 
                     ' 受信データ
-                    If value.Type = CAN_MSG_TYPE.CAN1_RX_MSG Then
+                    If value.Type = CAN_RX_MSG_TYPE.CAN1_RECIEVD Then
                         txbRx_Ch.Text = "CAN1"
                     Else
                         txbRx_Ch.Text = "CAN2"
@@ -335,11 +335,11 @@ Public Class Form1
                     RxCount = RxCount + 1
                     txbRxCount.Text = RxCount.ToString
 
-                ElseIf value.Type = CAN_MSG_TYPE.CAN1_TX_MSG_COMPLETE Or value.Type = CAN_MSG_TYPE.CAN2_TX_MSG_COMPLETE Then
+                ElseIf value.Type = CAN_RX_MSG_TYPE.CAN1_SENT Or value.Type = CAN_RX_MSG_TYPE.CAN2_SENT Then
                     ' Process for completion of transmisson
 
                     ' Single transmistion 送信データ
-                    If value.Type = CAN_MSG_TYPE.CAN1_TX_MSG_COMPLETE Then
+                    If value.Type = CAN_RX_MSG_TYPE.CAN1_SENT Then
                         txbTxCmp_Ch.Text = "CAN1"
                     Else
                         txbTxCmp_Ch.Text = "CAN2"
@@ -392,8 +392,8 @@ Public Class Form1
         canChMode = cmbTx_Ch.SelectedIndex
         ' The offline and silent checks run before any text is parsed, so a rejected send never
         ' reaches the Convert calls.
-        If (canChMode = CAN_CH.CAN_CH1 AndAlso Cl1.Can1Status = CAN_STATUS.CAN_STS_OFFLINE) OrElse _
-            (canChMode = CAN_CH.CAN_CH2 AndAlso Cl1.Can2Status = CAN_STATUS.CAN_STS_OFFLINE) Then
+        If (canChMode = CAN_CH.CH1 AndAlso Cl1.Can1Status = CAN_STATUS.BUSOFF) OrElse _
+            (canChMode = CAN_CH.CH2 AndAlso Cl1.Can2Status = CAN_STATUS.BUSOFF) Then
             'Display error message and exit if a single CAN frame is transmitted in offline state
             MessageBox.Show("Cannot transmit while offline." & vbCrLf & _
                             "Press Run to go online before transmitting.", _
@@ -403,8 +403,8 @@ Public Class Form1
 
         ' Silent mode cannot transmit, so the request is refused on the selected channel only. The
         ' other channel's mode is not checked.
-        If (canChMode = CAN_CH.CAN_CH1 AndAlso Cl1.Can1Mode = CAN_MODE.CAN_SIL) OrElse _
-            (canChMode = CAN_CH.CAN_CH2 AndAlso Cl1.Can2Mode = CAN_MODE.CAN_SIL) Then
+        If (canChMode = CAN_CH.CH1 AndAlso Cl1.Can1Mode = CAN_MODE.SILENT) OrElse _
+            (canChMode = CAN_CH.CH2 AndAlso Cl1.Can2Mode = CAN_MODE.SILENT) Then
             'Display error message and exit if a single CAN frame is transmitted in silent mode
             MessageBox.Show("Cannot transmit in silent mode." & vbCrLf & _
                             "Select normal mode in the communication settings to transmit.", _
@@ -413,7 +413,7 @@ Public Class Form1
         End If
 
         canTxMsg = New CAN_TX_MSG
-        canTxMsg.IdType = CAN_ID_TYPE.CAN_ID_STD                  'Standard Idのため0を設定
+        canTxMsg.IdType = CAN_ID_TYPE.STD                  'Standard Idのため0を設定
         canTxMsg.Id = Convert.ToUInt32(txbTx_ID.Text, 16)
         ' DLC is parsed as decimal while the ID and data are hex. MaxLength 1 limits the typed
         ' value to one digit, and "8" means eight data bytes.
@@ -446,8 +446,8 @@ Public Class Form1
         ' The same index-to-CAN_CH cast as the single send. This combo is separate from cmbTx_Ch
         ' and cmbCycTx2_Ch.
         canChMode = cmbCycTx_Ch.SelectedIndex
-        If (canChMode = CAN_CH.CAN_CH1 AndAlso Cl1.Can1Status = CAN_STATUS.CAN_STS_OFFLINE) OrElse _
-            (canChMode = CAN_CH.CAN_CH2 AndAlso Cl1.Can2Status = CAN_STATUS.CAN_STS_OFFLINE) Then
+        If (canChMode = CAN_CH.CH1 AndAlso Cl1.Can1Status = CAN_STATUS.BUSOFF) OrElse _
+            (canChMode = CAN_CH.CH2 AndAlso Cl1.Can2Status = CAN_STATUS.BUSOFF) Then
             'Display error message and exit if updating transmission box in offline state
             MessageBox.Show("Cannot transmit while offline." & vbCrLf & _
                             "Press Run to go online before transmitting.", _
@@ -455,8 +455,8 @@ Public Class Form1
             Exit Sub
         End If
 
-        If (canChMode = CAN_CH.CAN_CH1 AndAlso Cl1.Can1Mode = CAN_MODE.CAN_SIL) OrElse _
-            (canChMode = CAN_CH.CAN_CH2 AndAlso Cl1.Can2Mode = CAN_MODE.CAN_SIL) Then
+        If (canChMode = CAN_CH.CH1 AndAlso Cl1.Can1Mode = CAN_MODE.SILENT) OrElse _
+            (canChMode = CAN_CH.CH2 AndAlso Cl1.Can2Mode = CAN_MODE.SILENT) Then
             'Display error message and exit if updating transmission box in silent mode
             MessageBox.Show("Cannot transmit in silent mode." & vbCrLf & _
                             "Select normal mode in the communication settings to transmit.", _
@@ -467,7 +467,7 @@ Public Class Form1
         ' The cycle comes from txbCycTx_Interval as decimal milliseconds (label Cycle[ms]).
         ' MaxLength 4 limits typed input to 9999.
         canTxMsg = New CAN_TX_MSG
-        canTxMsg.IdType = CAN_ID_TYPE.CAN_ID_STD                  'Standard Idのため0を設定
+        canTxMsg.IdType = CAN_ID_TYPE.STD                  'Standard Idのため0を設定
         canTxMsg.Id = Convert.ToUInt32(txbCycTx_ID.Text, 16)
         canTxMsg.Dlc = Byte.Parse(txbCycTx_DLC.Text)
         canTxMsg.Data(0) = Convert.ToByte(txbCycTx_D0.Text, 16)
@@ -498,8 +498,8 @@ Public Class Form1
         canChMode = cmbCycTx2_Ch.SelectedIndex
 
         'If Run is not pressed, display error
-        If (canChMode = CAN_CH.CAN_CH1 AndAlso Cl1.Can1Status = CAN_STATUS.CAN_STS_OFFLINE) OrElse _
-            (canChMode = CAN_CH.CAN_CH2 AndAlso Cl1.Can2Status = CAN_STATUS.CAN_STS_OFFLINE) Then
+        If (canChMode = CAN_CH.CH1 AndAlso Cl1.Can1Status = CAN_STATUS.BUSOFF) OrElse _
+            (canChMode = CAN_CH.CH2 AndAlso Cl1.Can2Status = CAN_STATUS.BUSOFF) Then
             'Display error message and exit if starting periodic / scheduled transmission in offline state
             MessageBox.Show("Cannot transmit while offline." & vbCrLf & _
                             "Press Run to go online before transmitting.", _
@@ -507,8 +507,8 @@ Public Class Form1
             Exit Sub
         End If
 
-        If (canChMode = CAN_CH.CAN_CH1 AndAlso Cl1.Can1Mode = CAN_MODE.CAN_SIL) OrElse _
-            (canChMode = CAN_CH.CAN_CH2 AndAlso Cl1.Can2Mode = CAN_MODE.CAN_SIL) Then
+        If (canChMode = CAN_CH.CH1 AndAlso Cl1.Can1Mode = CAN_MODE.SILENT) OrElse _
+            (canChMode = CAN_CH.CH2 AndAlso Cl1.Can2Mode = CAN_MODE.SILENT) Then
             'Display error message and exit if starting periodic / scheduled transmission in silent mode
             MessageBox.Show("Cannot transmit in silent mode." & vbCrLf & _
                             "Select normal mode in the communication settings to transmit.", _

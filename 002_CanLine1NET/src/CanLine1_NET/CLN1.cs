@@ -572,6 +572,9 @@ namespace CanLine1_NET
             if (!IsOpen) { return CL_RETURN.DEVICE_NOT_OPENED; }
             try
             {
+                if (IsCanStart) CanStop(CAN_CH_EX.ALL);
+                if (IsLinStart) LinStop();
+
                 if ((null != FThread) && (FThread.IsAlive))
                 {
                     FbAbortReq = true;
@@ -580,8 +583,6 @@ namespace CanLine1_NET
                     FThread = null;
                 }
 
-                if (IsCanStart) CanStop(CAN_CH_EX.ALL);
-                if (IsLinStart) LinStop();
                 if (Fftdi.IsOpen) Fftdi.Close();
 
                 return CL_RETURN.OK;
@@ -788,7 +789,7 @@ namespace CanLine1_NET
             if (IsCanStart) { return CL_RETURN.CAN_STARTED; }
             try
             {
-                byte[] txBuf = new byte[1 + 2 + 1 + 5];
+                byte[] txBuf = new byte[1 + 2 + 1 + 7];
                 byte[] rxBuf = new byte[5];
 
                 uint dwBytesWritten = 0;
@@ -1255,10 +1256,10 @@ namespace CanLine1_NET
                     return CL_RETURN.CAN_MODE_SILENT;
                 }
 
-                // 26-byte send frame: channel, sub-command, box, 4-byte interval, pad or ID type,
+                // 25-byte send frame: channel, sub-command, box, 4-byte interval, ID type,
                 // 4-byte ID, DLC, 8 data bytes. Sub-command 0 sends at once through box 0 with
                 // zero time.
-                byte[] txBuf = new byte[1 + 2 + 1 + 1 + 1 + 4 + 1 + 8];
+                byte[] txBuf = new byte[1 + 2 + 1 + 1 + 1 + 1 + 4 + 1 + 4 + 1 + 8];
 
                 uint dwBytesWritten = 0;
 
@@ -1305,7 +1306,7 @@ namespace CanLine1_NET
             if (!IsOpen) { return CL_RETURN.DEVICE_NOT_OPENED; }
             try
             {
-                byte[] txBuf = new byte[1 + 2 + 1 + 1 + 1 + 4 + 1 + 8];
+                byte[] txBuf = new byte[1 + 2 + 1 + 1 + 1 + 1 + 4 + 1 + 4 + 1 + 8];
 
                 uint dwBytesWritten = 0;
 
@@ -1669,7 +1670,7 @@ namespace CanLine1_NET
             if (!IsLinStart) { return CL_RETURN.LIN_NOT_STARTED; }
             try
             {
-                byte[] txBuf = new byte[1 + 2 + 1 + 1 + 1 + 4 + 1 + 8 + 1];
+                byte[] txBuf = new byte[1 + 2 + 1 + 1 + 1 + 4 + 1 + 1 + 8 + 1];
 
                 uint dwBytesWritten = 0;
 
@@ -1710,7 +1711,7 @@ namespace CanLine1_NET
             if (!IsOpen) { return CL_RETURN.DEVICE_NOT_OPENED; }
             try
             {
-                byte[] txBuf = new byte[1 + 2 + 1 + 1 + 1 + 4 + 1 + 8 + 1];
+                byte[] txBuf = new byte[1 + 2 + 1 + 1 + 1 + 4 + 1 + 1 + 8 + 1];
 
                 uint dwBytesWritten = 0;
 
@@ -1848,7 +1849,7 @@ namespace CanLine1_NET
             if (!IsOpen) { return CL_RETURN.DEVICE_NOT_OPENED; }
             try
             {
-                byte[] txBuf = new byte[1 + 2 + 1 + 1 + 1 + 4 + 1 + 8 + 1];
+                byte[] txBuf = new byte[1 + 2 + 1 + 1 + 1 + 4 + 1 + 1 + 8 + 1];
 
                 uint dwBytesWritten = 0;
 
