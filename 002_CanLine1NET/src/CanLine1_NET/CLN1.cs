@@ -311,7 +311,6 @@ namespace CanLine1_NET
         #region デバイスからの受信処理
         private void Execute()
         {
-            FbAbortReq = false;
             while (!FbAbortReq)
             {
                 if (IsCanStart || IsLinStart)
@@ -546,6 +545,7 @@ namespace CanLine1_NET
 
                     // The reader thread is started last so that the purges and stop commands above
                     // do not race with it for incoming bytes.
+                    FbAbortReq = false;
                     FThread = new System.Threading.Thread(new System.Threading.ThreadStart(this.Execute));
                     FThread.Start();
                    
@@ -705,6 +705,7 @@ namespace CanLine1_NET
                     CanStop(CAN_CH_EX.ALL);
                     LinStop();
 
+                    FbAbortReq = false;
                     FThread = new System.Threading.Thread(this.Execute);
                     FThread.Start();
 
