@@ -360,11 +360,11 @@ namespace FTD2XX_NET
 
         private static Job NewJob(byte[] f, int flags, bool schedule, int rounds, int channel)
         {
-            Job job = new Job { Schedule = schedule, Rounds = rounds, Channel = channel, Due = Clock.ElapsedMilliseconds };
+            // Due times start at 0, so every ticked box is due at the first step.
+            Job job = new Job { Schedule = schedule, Rounds = rounds, Channel = channel };
             for (int i = 0; i < BOX_NUM; i++)
             {
                 if (0 != f[flags + i]) { job.Boxes.Add(i); }
-                job.BoxDue[i] = job.Due;
             }
             return job;
         }
