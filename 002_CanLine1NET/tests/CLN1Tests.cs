@@ -169,6 +169,7 @@ public class CLN1Tests : IDisposable
     public void L6_StartAndStopChannels()
     {
         Assert.Equal(R.OK, cl.Open());
+        Assert.Equal(R.OK, cl.CanSetConfig(CLN1.CAN_CH.CH2, Conf(CLN1.CAN_MODE.NORMAL)));
         Assert.Equal(R.OK, cl.CanStart(CLN1.CAN_CH_EX.CH2));
         Assert.Equal(CLN1.CAN_STATUS.BUSOFF, cl.Can1Status);
         Assert.Equal(CLN1.CAN_STATUS.BUSON, cl.Can2Status);
@@ -177,6 +178,8 @@ public class CLN1Tests : IDisposable
         Assert.Equal(R.OK, cl.CanStop(CLN1.CAN_CH_EX.CH1));
         Assert.Equal(CLN1.CAN_STATUS.BUSOFF, cl.Can1Status);
         Assert.Equal(CLN1.CAN_STATUS.BUSON, cl.Can2Status);
+        Assert.Equal(R.OK, cl.CanSingleSend(CLN1.CAN_CH.CH2, CanMsg(0x42)));
+        Assert.True(Can(l => Count(CLN1.CAN_RX_MSG_TYPE.CAN2_SENT) == 1));
         Assert.Equal(R.OK, cl.CanStop(CLN1.CAN_CH_EX.ALL));
         Assert.Equal(CLN1.CAN_STATUS.BUSOFF, cl.Can2Status);
     }
@@ -329,6 +332,10 @@ public class CLN1Tests : IDisposable
         Assert.Equal(CLN1.LIN_SUM_TYPE.CLASSIC, lin[0].SumType);
         Assert.Equal(CLN1.LIN_SUM_TYPE.ENHANCED, lin[1].SumType);
         Assert.Equal(0xCD, lin[0].Data[1]);
+
+        FTDI.InjectPacket(Packet(0xF6, 0x21, 9, 1, 2, 3, 4, 5, 6, 7, 8, 0));
+        Assert.True(Lin(l => l.Count == 6));
+        Assert.Equal(new byte[] { 1, 2, 3, 4, 5, 6, 7, 8 }, lin[5].Data);
     }
 
     [Fact]
@@ -364,6 +371,11 @@ public class CLN1Tests : IDisposable
         Assert.Equal(2, can[0].Dlc);
         Assert.Equal(CLN1.CAN_ID_TYPE.STD, can[0].IdType);
         Assert.Equal(new byte[] { 0x5A, 0xA5, 0, 0, 0, 0, 0, 0 }, can[0].Data);
+
+        FTDI.InjectPacket(Packet(0xF3, 0x23, 0x01, 0, 0, 0x0C, 1, 2, 3, 4, 5, 6, 7, 8));
+        Assert.True(Can(l => l.Count == 2));
+        Assert.Equal(12, can[1].Dlc);
+        Assert.Equal(new byte[] { 1, 2, 3, 4, 5, 6, 7, 8 }, can[1].Data);
     }
 
     [Fact]

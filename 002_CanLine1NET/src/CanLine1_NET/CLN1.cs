@@ -261,6 +261,9 @@ namespace CanLine1_NET
 
         private object FlockObjectCan = new object();
         private object FlockObjectLin = new object();
+        // Held by the reader for each pass and by each command while it waits for its reply, so
+        // the reader never takes a reply's bytes.
+        private object FlockObjectDev = new object();
 
         private CAN_STATUS[] CanStatus = new CAN_STATUS[2];
         private CAN_MODE[] CanMode = new CAN_MODE[2];
@@ -313,6 +316,7 @@ namespace CanLine1_NET
         {
             while (!FbAbortReq)
             {
+                lock (FlockObjectDev)
                 if (IsCanStart || IsLinStart)
                 {
                     //受信データをバッファから読み込み
@@ -351,11 +355,10 @@ namespace CanLine1_NET
                                     // IdType STD.
                                     msg.Id = id & 0x7FFFFFFF;
                                     msg.IdType = 0 == (id & 0x80000000) ? CAN_ID_TYPE.STD : CAN_ID_TYPE.EXT;
-                                    // Only the low 7 bits of the DLC byte are kept. A value above
-                                    // 8 would overrun the 8-byte Data array in Array.Copy and
-                                    // throw an exception on this thread.
+                                    // Only the low 7 bits of the DLC byte are kept. A DLC of 9 to
+                                    // 15 still carries only 8 data bytes, so at most 8 are copied.
                                     msg.Dlc = (byte)(buf[10 + i * MSG_SIZE] & 0x7F);
-                                    Array.Copy(buf, 11 + i * MSG_SIZE, msg.Data, 0, msg.Dlc);
+                                    Array.Copy(buf, 11 + i * MSG_SIZE, msg.Data, 0, Math.Min(msg.Dlc, (byte)8));
 
                                     // The receive queue is shared with CanGetMessage on the
                                     // caller's thread, so every enqueue and dequeue must happen
@@ -380,11 +383,11 @@ namespace CanLine1_NET
                                     msg.Type = (LIN_RX_MSG_TYPE)cmd;
                                     // LIN packet layout: bytes 2-5 time stamp, byte 6 ID, byte 7
                                     // DLC, bytes 8-15 data, byte 16 status. The DLC is taken
-                                    // unmasked, so any value above 8 throws in Array.Copy.
+                                    // unmasked; at most 8 data bytes are copied.
                                     msg.TimeStamp = BitConverter.ToUInt32(buf, 2 + i * MSG_SIZE);
                                     msg.Id = buf[6 + i * MSG_SIZE];
                                     msg.Dlc = buf[7 + i * MSG_SIZE];
-                                    Array.Copy(buf, 8 + i * MSG_SIZE, msg.Data, 0, msg.Dlc);
+                                    Array.Copy(buf, 8 + i * MSG_SIZE, msg.Data, 0, Math.Min(msg.Dlc, (byte)8));
                                     byte Status = buf[16 + i * MSG_SIZE];
                                     // Status values 0 and 1 mean a successful frame and carry the
                                     // checksum type (classic or enhanced). Values 2 and above are
@@ -505,7 +508,8 @@ namespace CanLine1_NET
             FsOtherErrorMsg = "";
             try
             {
-                uint SearchedIndex = 0;
+                // Stays past the last index, so OpenByIndex finds nothing, when no device matches.
+                uint SearchedIndex = uint.MaxValue;
                 uint dwCount = 0;
                 FTD2XX_NET.FTDI.FT_STATUS ftStatus = 0;
 
@@ -537,17 +541,16 @@ namespace CanLine1_NET
                     Fftdi.SetTimeouts(1000, 1000);
                     Fftdi.Purge(FTD2XX_NET.FTDI.FT_PURGE.FT_PURGE_RX | FTD2XX_NET.FTDI.FT_PURGE.FT_PURGE_TX);
 
-                    // Both buses are stopped at open, so the device starts from a known idle
-                    // state. These calls go through IsOpen, which is still false at this point
-                    // because the thread has not started yet.
-                    CanStop(CAN_CH_EX.ALL);
-                    LinStop();
-
-                    // The reader thread is started last so that the purges and stop commands above
-                    // do not race with it for incoming bytes.
+                    // The reader thread is started before the stop commands, as they go through
+                    // IsOpen. It reads nothing until a bus is started.
                     FbAbortReq = false;
                     FThread = new System.Threading.Thread(new System.Threading.ThreadStart(this.Execute));
                     FThread.Start();
+
+                    // Both buses are stopped at open, so the device starts from a known idle
+                    // state.
+                    CanStop(CAN_CH_EX.ALL);
+                    LinStop();
                    
                     return CL_RETURN.OK;
                 }
@@ -601,6 +604,7 @@ namespace CanLine1_NET
         {
             FsOtherErrorMsg = "";
             if (!IsOpen) { return CL_RETURN.DEVICE_NOT_OPENED; }
+            lock (FlockObjectDev)
             try
             {
                 byte[] txBuf = new byte[1 + 2 + 1];
@@ -702,12 +706,12 @@ namespace CanLine1_NET
                     Fftdi.SetTimeouts(1000, 1000);
                     Fftdi.Purge(FTD2XX_NET.FTDI.FT_PURGE.FT_PURGE_RX | FTD2XX_NET.FTDI.FT_PURGE.FT_PURGE_TX);
 
-                    CanStop(CAN_CH_EX.ALL);
-                    LinStop();
-
                     FbAbortReq = false;
                     FThread = new System.Threading.Thread(this.Execute);
                     FThread.Start();
+
+                    CanStop(CAN_CH_EX.ALL);
+                    LinStop();
 
                     return CL_RETURN.OK;
                 }
@@ -788,6 +792,7 @@ namespace CanLine1_NET
             FsOtherErrorMsg = "";
             if (!IsOpen) { return CL_RETURN.DEVICE_NOT_OPENED; }
             if (IsCanStart) { return CL_RETURN.CAN_STARTED; }
+            lock (FlockObjectDev)
             try
             {
                 byte[] txBuf = new byte[1 + 2 + 1 + 7];
@@ -931,6 +936,7 @@ namespace CanLine1_NET
             FsOtherErrorMsg = "";
             if (!IsOpen) { return CL_RETURN.DEVICE_NOT_OPENED; }
             if (IsCanStart) { return CL_RETURN.CAN_STARTED; }
+            lock (FlockObjectDev)
             try
             {
                 byte[] txBuf = new byte[1 + 2 + 1 + 12 + 1];
@@ -1059,6 +1065,7 @@ namespace CanLine1_NET
         {
             FsOtherErrorMsg = "";
             if (!IsOpen) { return CL_RETURN.DEVICE_NOT_OPENED; }
+            lock (FlockObjectDev)
             try
             {
                 byte[] txBuf = new byte[1 + 2 + 1 + 14 + 1];
@@ -1176,7 +1183,7 @@ namespace CanLine1_NET
                     CanStatus[1] = CAN_STATUS.BUSON;
                 }
 
-                FqueCanRxMsg.Clear();
+                lock (FlockObjectCan) FqueCanRxMsg.Clear();
                 // A single flag covers both channels, so starting either channel enables receive
                 // polling and sending on both.
                 IsCanStart = true;
@@ -1228,7 +1235,8 @@ namespace CanLine1_NET
                     CanStatus[1] = CAN_STATUS.BUSOFF;
                 }
 
-                IsCanStart = false;
+                // The flag stays set while the other channel still runs.
+                IsCanStart = (CAN_STATUS.BUSOFF != CanStatus[0]) || (CAN_STATUS.BUSOFF != CanStatus[1]);
 
                 return CL_RETURN.OK;
 
@@ -1515,6 +1523,7 @@ namespace CanLine1_NET
             FsOtherErrorMsg = "";
             if (!IsOpen)  { return CL_RETURN.DEVICE_NOT_OPENED; }
             if (IsLinStart) { return CL_RETURN.LIN_STARTED; }
+            lock (FlockObjectDev)
             try
             {
                 byte[] txBuf = new byte[1 + 2 + 1 + 2];
@@ -1612,7 +1621,7 @@ namespace CanLine1_NET
                 }
 
                 FsLinStatus = LIN_STATUS.BUSON;
-                FqueLinRxMsg.Clear();
+                lock (FlockObjectLin) FqueLinRxMsg.Clear();
                 IsLinStart = true;
 
                 return CL_RETURN.OK;
