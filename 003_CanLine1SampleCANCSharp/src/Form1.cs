@@ -101,6 +101,7 @@ namespace CanLine1_Sample_CAN_CSharp
             RxCount = 0;
             TxCount = 0;
             txbRxCount.Text = "";
+            txbTxCount.Text = "";
 
             txbRx_Ch.Text = "";
             txbRx_ID.Text = "";
@@ -116,14 +117,23 @@ namespace CanLine1_Sample_CAN_CSharp
             
             // Rules for the range: both fields filled gives From..To; only From gives From..0x7FF,
             // the top 11-bit standard ID; only To gives 0..To. For example, the defaults "100" and
-            // "1FF" give 0x100..0x1FF. When both fields are empty or do not parse, the filter is
-            // still set, with whatever FromID/ToID the new CAN_ID_FILTER holds.
+            // "1FF" give 0x100..0x1FF. A field that does not parse stops Run with an error; when
+            // both fields are empty, the filter is still set, with the 0/0 the new CAN_ID_FILTER
+            // holds.
             if (chkCAN1_Filter.Checked)
             {
                 CLN1.CAN_ID_FILTER id1Filter = new CLN1.CAN_ID_FILTER();
                 // Only filter slot 0 is used per channel, with standard IDs.
                 id1Filter.FilterNo = 0;
                 id1Filter.IdType = CLN1.CAN_ID_TYPE.STD;
+                uint parsedId;
+                if ((txbCAN1_IdFrom.Text != "" && !UInt32TryParseHex(txbCAN1_IdFrom.Text, out parsedId)) ||
+                    (txbCAN1_IdTo.Text != "" && !UInt32TryParseHex(txbCAN1_IdTo.Text, out parsedId)))
+                {
+                    MessageBox.Show("Run Error" + Environment.NewLine + "CAN1 Set ID Filetr Error", "Error",
+                                        MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1);
+                    return;
+                }
                 if (txbCAN1_IdFrom.Text != "" && txbCAN1_IdTo.Text != "")
                 {
                     uint fromId, toId;
@@ -166,6 +176,14 @@ namespace CanLine1_Sample_CAN_CSharp
                 CLN1.CAN_ID_FILTER id2Filter = new CLN1.CAN_ID_FILTER();
                 id2Filter.FilterNo = 0;
                 id2Filter.IdType = CLN1.CAN_ID_TYPE.STD;
+                uint parsedId;
+                if ((txbCAN2_IdFrom.Text != "" && !UInt32TryParseHex(txbCAN2_IdFrom.Text, out parsedId)) ||
+                    (txbCAN2_IdTo.Text != "" && !UInt32TryParseHex(txbCAN2_IdTo.Text, out parsedId)))
+                {
+                    MessageBox.Show("Run Error" + Environment.NewLine + "CAN2 Set ID Filetr Error", "Error",
+                                        MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1);
+                    return;
+                }
                 if (txbCAN2_IdFrom.Text != "" && txbCAN2_IdTo.Text != "")
                 {
                     uint fromId, toId;
@@ -406,17 +424,26 @@ namespace CanLine1_Sample_CAN_CSharp
             CLN1.CAN_TX_MSG txMsg = new CLN1.CAN_TX_MSG();
             txMsg.IdType = CLN1.CAN_ID_TYPE.STD;
             // The ID is hexadecimal and the DLC is decimal. The DLC box allows one character, so
-            // the DLC is 0..9.
-            txMsg.Id = Convert.ToUInt32(txbTx_ID.Text, 16);
-            txMsg.Dlc = Byte.Parse(txbTx_DLC.Text);
-            txMsg.Data[0] = Convert.ToByte(txbTx_D0.Text, 16);
-            txMsg.Data[1] = Convert.ToByte(txbTx_D1.Text, 16);
-            txMsg.Data[2] = Convert.ToByte(txbTx_D2.Text, 16);
-            txMsg.Data[3] = Convert.ToByte(txbTx_D3.Text, 16);
-            txMsg.Data[4] = Convert.ToByte(txbTx_D4.Text, 16);
-            txMsg.Data[5] = Convert.ToByte(txbTx_D5.Text, 16);
-            txMsg.Data[6] = Convert.ToByte(txbTx_D6.Text, 16);
-            txMsg.Data[7] = Convert.ToByte(txbTx_D7.Text, 16);
+            // the DLC is 0..9. An empty or unreadable field shows an error and sends nothing.
+            try
+            {
+                txMsg.Id = Convert.ToUInt32(txbTx_ID.Text, 16);
+                txMsg.Dlc = Byte.Parse(txbTx_DLC.Text);
+                txMsg.Data[0] = Convert.ToByte(txbTx_D0.Text, 16);
+                txMsg.Data[1] = Convert.ToByte(txbTx_D1.Text, 16);
+                txMsg.Data[2] = Convert.ToByte(txbTx_D2.Text, 16);
+                txMsg.Data[3] = Convert.ToByte(txbTx_D3.Text, 16);
+                txMsg.Data[4] = Convert.ToByte(txbTx_D4.Text, 16);
+                txMsg.Data[5] = Convert.ToByte(txbTx_D5.Text, 16);
+                txMsg.Data[6] = Convert.ToByte(txbTx_D6.Text, 16);
+                txMsg.Data[7] = Convert.ToByte(txbTx_D7.Text, 16);
+            }
+            catch (Exception ex) when (ex is FormatException || ex is OverflowException || ex is ArgumentException)
+            {
+                MessageBox.Show("Invalid input." + Environment.NewLine + "Enter the ID and data in hexadecimal and the DLC in decimal.", "Error",
+                                    MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1);
+                return;
+            }
             if (Cl1.CanSingleSend(can_ch, txMsg) != CLN1.CL_RETURN.OK)
             {
                 MessageBox.Show("Failed to transmit a single CAN frame", "Error",
@@ -448,21 +475,29 @@ namespace CanLine1_Sample_CAN_CSharp
              
             CLN1.CAN_TX_MSG txMsg = new CLN1.CAN_TX_MSG();
             txMsg.IdType = CLN1.CAN_ID_TYPE.STD;
-            txMsg.Id = Convert.ToUInt32(txbCycTx_ID.Text, 16);
-            txMsg.Dlc = Byte.Parse(txbCycTx_DLC.Text);
-            txMsg.Data[0] = Convert.ToByte(txbCycTx_D0.Text, 16);
-            txMsg.Data[1] = Convert.ToByte(txbCycTx_D1.Text, 16);
-            txMsg.Data[2] = Convert.ToByte(txbCycTx_D2.Text, 16);
-            txMsg.Data[3] = Convert.ToByte(txbCycTx_D3.Text, 16);
-            txMsg.Data[4] = Convert.ToByte(txbCycTx_D4.Text, 16);
-            txMsg.Data[5] = Convert.ToByte(txbCycTx_D5.Text, 16);
-            txMsg.Data[6] = Convert.ToByte(txbCycTx_D6.Text, 16);
-            txMsg.Data[7] = Convert.ToByte(txbCycTx_D7.Text, 16);
-            // The cycle is in milliseconds, as the "Cycle[ms]" label shows. MaxLength 4 keeps the
-            // typed value at 9999 or less.
-            if (Cl1.CanSetSendBox(can_ch, cmbCycTx_BoxNo.SelectedIndex, txMsg, UInt32.Parse(txbCycTx_Interval.Text)) != CLN1.CL_RETURN.OK)
+            try
             {
-                MessageBox.Show("Failed to update CAN Tx box", "Error",
+                txMsg.Id = Convert.ToUInt32(txbCycTx_ID.Text, 16);
+                txMsg.Dlc = Byte.Parse(txbCycTx_DLC.Text);
+                txMsg.Data[0] = Convert.ToByte(txbCycTx_D0.Text, 16);
+                txMsg.Data[1] = Convert.ToByte(txbCycTx_D1.Text, 16);
+                txMsg.Data[2] = Convert.ToByte(txbCycTx_D2.Text, 16);
+                txMsg.Data[3] = Convert.ToByte(txbCycTx_D3.Text, 16);
+                txMsg.Data[4] = Convert.ToByte(txbCycTx_D4.Text, 16);
+                txMsg.Data[5] = Convert.ToByte(txbCycTx_D5.Text, 16);
+                txMsg.Data[6] = Convert.ToByte(txbCycTx_D6.Text, 16);
+                txMsg.Data[7] = Convert.ToByte(txbCycTx_D7.Text, 16);
+                // The cycle is in milliseconds, as the "Cycle[ms]" label shows. MaxLength 4 keeps
+                // the typed value at 9999 or less.
+                if (Cl1.CanSetSendBox(can_ch, cmbCycTx_BoxNo.SelectedIndex, txMsg, UInt32.Parse(txbCycTx_Interval.Text)) != CLN1.CL_RETURN.OK)
+                {
+                    MessageBox.Show("Failed to update CAN Tx box", "Error",
+                                        MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1);
+                }
+            }
+            catch (Exception ex) when (ex is FormatException || ex is OverflowException || ex is ArgumentException)
+            {
+                MessageBox.Show("Invalid input." + Environment.NewLine + "Enter the ID and data in hexadecimal, and the DLC and cycle in decimal.", "Error",
                                     MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1);
             }
         }
@@ -509,7 +544,13 @@ namespace CanLine1_Sample_CAN_CSharp
             {
                 // A repeat count of 0 means endless, as the "※0=Endless" label shows. MaxLength 3
                 // keeps the value at 999 or less, which fits UInt16.
-                if (Cl1.CanStartScheduleSend(can_ch, SendBoxUsedFlg, UInt16.Parse(txbRepeatCount.Text)) != CLN1.CL_RETURN.OK)
+                UInt16 repeatCount;
+                if (!UInt16.TryParse(txbRepeatCount.Text, out repeatCount))
+                {
+                    MessageBox.Show("Invalid input." + Environment.NewLine + "Enter the repeat count in decimal.", "Error",
+                                        MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1);
+                }
+                else if (Cl1.CanStartScheduleSend(can_ch, SendBoxUsedFlg, repeatCount) != CLN1.CL_RETURN.OK)
                 {
                     MessageBox.Show("Failed to start scheduled transmission", "Error",
                                         MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1);

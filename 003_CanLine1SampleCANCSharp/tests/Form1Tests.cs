@@ -131,6 +131,9 @@ public class Form1Tests
             Assert.True(w.Until(() => w["txbTxCount"] == "1" && w["txbRxCount"] == "1"));
             Assert.Equal(new[] { "CAN1", "123", "2", "11", "22", "00" }, new[] { w["txbTxCmp_Ch"], w["txbTxCmp_ID"], w["txbTxCmp_DLC"], w["txbTxCmp_D0"], w["txbTxCmp_D1"], w["txbTxCmp_D2"] });
             Assert.Equal(new[] { "CAN2", "123", "2", "11", "22", "00" }, new[] { w["txbRx_Ch"], w["txbRx_ID"], w["txbRx_DLC"], w["txbRx_D0"], w["txbRx_D1"], w["txbRx_D2"] });
+            w["txbTx_D0"] = "";
+            Assert.StartsWith("Invalid input.", w.Dialog(() => w.Click("button3")));
+            Assert.False(w.Until(() => w["txbTxCount"] != "1", 300));
         }
     }
 
@@ -140,6 +143,10 @@ public class Form1Tests
         using (Window w = new Window(new Form1()))
         {
             w.Get<CheckBox>("chkCAN2_Filter").Checked = true;
+            w["txbCAN2_IdFrom"] = "1G0";
+            Assert.EndsWith("CAN2 Set ID Filetr Error", w.Dialog(() => w.Click("button1")));
+            w.Click("button2");
+            w["txbCAN2_IdFrom"] = "100";
             w.Click("button1");
             Assert.True(w.Until(() => w["txbCan2Status"] == "Online"));
             w.Click("button3");
