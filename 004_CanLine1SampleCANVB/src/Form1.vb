@@ -87,6 +87,7 @@ Public Class Form1
         RxCount = 0
         TxCount = 0
         txbRxCount.Text = ""
+        txbTxCount.Text = ""
         txbRx_Ch.Text = ""
         txbRx_ID.Text = ""
         txbRx_DLC.Text = ""
@@ -105,7 +106,13 @@ Public Class Form1
             can1Filt.IdType = 0
 
             ' An empty box leaves that end open. Only From "100" gives 0x100..0x7FF, only To "1FF"
-            ' gives 0x000..0x1FF, and both filled uses the pair as typed.
+            ' gives 0x000..0x1FF, and both filled uses the pair as typed. A box that is not hex
+            ' stops Run with an error.
+            If (txbCAN1_IdFrom.Text <> "" AndAlso Not UInt32TryParseHex(txbCAN1_IdFrom.Text, can1FiltFromID)) OrElse _
+                (txbCAN1_IdTo.Text <> "" AndAlso Not UInt32TryParseHex(txbCAN1_IdTo.Text, can1FiltToID)) Then
+                MessageBox.Show("Run Error" & vbCrLf & "CAN1 Set ID Filetr Error", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                Exit Sub
+            End If
             If (txbCAN1_IdFrom.Text <> "") AndAlso (txbCAN1_IdTo.Text <> "") Then
                 'From and To are both input
                 If UInt32TryParseHex(txbCAN1_IdFrom.Text, can1FiltFromID) AndAlso UInt32TryParseHex(txbCAN1_IdTo.Text, can1FiltToID) Then
@@ -142,6 +149,11 @@ Public Class Form1
             can2Filt.IdType = 0
 
             ' The same range rules as CAN1, sent to filter slot 0 of CAN2.
+            If (txbCAN2_IdFrom.Text <> "" AndAlso Not UInt32TryParseHex(txbCAN2_IdFrom.Text, can2FiltFromID)) OrElse _
+                (txbCAN2_IdTo.Text <> "" AndAlso Not UInt32TryParseHex(txbCAN2_IdTo.Text, can2FiltToID)) Then
+                MessageBox.Show("Run Error" & vbCrLf & "CAN2 Set ID Filetr Error", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                Exit Sub
+            End If
             If (txbCAN2_IdFrom.Text <> "") AndAlso (txbCAN2_IdTo.Text <> "") Then
                 'From and To are both input
                 If UInt32TryParseHex(txbCAN2_IdFrom.Text, can2FiltFromID) AndAlso UInt32TryParseHex(txbCAN2_IdTo.Text, can2FiltToID) Then
@@ -414,20 +426,25 @@ Public Class Form1
 
         canTxMsg = New CAN_TX_MSG
         canTxMsg.IdType = CAN_ID_TYPE.STD                  'Standard Idのため0を設定
-        canTxMsg.Id = Convert.ToUInt32(txbTx_ID.Text, 16)
-        ' DLC is parsed as decimal while the ID and data are hex. MaxLength 1 limits the typed
-        ' value to one digit, and "8" means eight data bytes.
-        canTxMsg.Dlc = Byte.Parse(txbTx_DLC.Text)
-        ' All eight bytes are filled even when DLC is smaller. Each box must still hold valid hex,
-        ' or Convert throws before the send.
-        canTxMsg.Data(0) = Convert.ToByte(txbTx_D0.Text, 16)
-        canTxMsg.Data(1) = Convert.ToByte(txbTx_D1.Text, 16)
-        canTxMsg.Data(2) = Convert.ToByte(txbTx_D2.Text, 16)
-        canTxMsg.Data(3) = Convert.ToByte(txbTx_D3.Text, 16)
-        canTxMsg.Data(4) = Convert.ToByte(txbTx_D4.Text, 16)
-        canTxMsg.Data(5) = Convert.ToByte(txbTx_D5.Text, 16)
-        canTxMsg.Data(6) = Convert.ToByte(txbTx_D6.Text, 16)
-        canTxMsg.Data(7) = Convert.ToByte(txbTx_D7.Text, 16)
+        Try
+            canTxMsg.Id = Convert.ToUInt32(txbTx_ID.Text, 16)
+            ' DLC is parsed as decimal while the ID and data are hex. MaxLength 1 limits the typed
+            ' value to one digit, and "8" means eight data bytes.
+            canTxMsg.Dlc = Byte.Parse(txbTx_DLC.Text)
+            ' All eight bytes are filled even when DLC is smaller. Each box must still hold valid
+            ' hex, or an error is shown and nothing is sent.
+            canTxMsg.Data(0) = Convert.ToByte(txbTx_D0.Text, 16)
+            canTxMsg.Data(1) = Convert.ToByte(txbTx_D1.Text, 16)
+            canTxMsg.Data(2) = Convert.ToByte(txbTx_D2.Text, 16)
+            canTxMsg.Data(3) = Convert.ToByte(txbTx_D3.Text, 16)
+            canTxMsg.Data(4) = Convert.ToByte(txbTx_D4.Text, 16)
+            canTxMsg.Data(5) = Convert.ToByte(txbTx_D5.Text, 16)
+            canTxMsg.Data(6) = Convert.ToByte(txbTx_D6.Text, 16)
+            canTxMsg.Data(7) = Convert.ToByte(txbTx_D7.Text, 16)
+        Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is OverflowException OrElse TypeOf ex Is ArgumentException
+            MessageBox.Show("Invalid input." & vbCrLf & "Enter the ID and data in hexadecimal and the DLC in decimal.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            Exit Sub
+        End Try
 
         ret = Cl1.CanSingleSend(canChMode, canTxMsg)
         If ret <> 0 Then
@@ -468,19 +485,24 @@ Public Class Form1
         ' MaxLength 4 limits typed input to 9999.
         canTxMsg = New CAN_TX_MSG
         canTxMsg.IdType = CAN_ID_TYPE.STD                  'Standard Idのため0を設定
-        canTxMsg.Id = Convert.ToUInt32(txbCycTx_ID.Text, 16)
-        canTxMsg.Dlc = Byte.Parse(txbCycTx_DLC.Text)
-        canTxMsg.Data(0) = Convert.ToByte(txbCycTx_D0.Text, 16)
-        canTxMsg.Data(1) = Convert.ToByte(txbCycTx_D1.Text, 16)
-        canTxMsg.Data(2) = Convert.ToByte(txbCycTx_D2.Text, 16)
-        canTxMsg.Data(3) = Convert.ToByte(txbCycTx_D3.Text, 16)
-        canTxMsg.Data(4) = Convert.ToByte(txbCycTx_D4.Text, 16)
-        canTxMsg.Data(5) = Convert.ToByte(txbCycTx_D5.Text, 16)
-        canTxMsg.Data(6) = Convert.ToByte(txbCycTx_D6.Text, 16)
-        canTxMsg.Data(7) = Convert.ToByte(txbCycTx_D7.Text, 16)
+        Try
+            canTxMsg.Id = Convert.ToUInt32(txbCycTx_ID.Text, 16)
+            canTxMsg.Dlc = Byte.Parse(txbCycTx_DLC.Text)
+            canTxMsg.Data(0) = Convert.ToByte(txbCycTx_D0.Text, 16)
+            canTxMsg.Data(1) = Convert.ToByte(txbCycTx_D1.Text, 16)
+            canTxMsg.Data(2) = Convert.ToByte(txbCycTx_D2.Text, 16)
+            canTxMsg.Data(3) = Convert.ToByte(txbCycTx_D3.Text, 16)
+            canTxMsg.Data(4) = Convert.ToByte(txbCycTx_D4.Text, 16)
+            canTxMsg.Data(5) = Convert.ToByte(txbCycTx_D5.Text, 16)
+            canTxMsg.Data(6) = Convert.ToByte(txbCycTx_D6.Text, 16)
+            canTxMsg.Data(7) = Convert.ToByte(txbCycTx_D7.Text, 16)
 
-        'Send data and Interval is updated in the selected transmission box
-        ret = Cl1.CanSetSendBox(canChMode, cmbCycTx_BoxNo.SelectedIndex, canTxMsg, UInt32.Parse(txbCycTx_Interval.Text))
+            'Send data and Interval is updated in the selected transmission box
+            ret = Cl1.CanSetSendBox(canChMode, cmbCycTx_BoxNo.SelectedIndex, canTxMsg, UInt32.Parse(txbCycTx_Interval.Text))
+        Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is OverflowException OrElse TypeOf ex Is ArgumentException
+            MessageBox.Show("Invalid input." & vbCrLf & "Enter the ID and data in hexadecimal, and the DLC and cycle in decimal.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            Exit Sub
+        End Try
         If ret <> 0 Then
             'Display error message and exit if the transmission box cannot be updated
             MessageBox.Show("Failed to update CAN Tx box", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -535,7 +557,12 @@ Public Class Form1
 
         ElseIf rdoSchedule.Checked = True Then
             'Transmission via scheduled send
-            ret = Cl1.CanStartScheduleSend(canChMode, chkVal, UInt16.Parse(txbRepeatCount.Text))
+            Dim repeatCount As UInt16
+            If Not UInt16.TryParse(txbRepeatCount.Text, repeatCount) Then
+                MessageBox.Show("Invalid input." & vbCrLf & "Enter the repeat count in decimal.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                Exit Sub
+            End If
+            ret = Cl1.CanStartScheduleSend(canChMode, chkVal, repeatCount)
             If ret <> 0 Then
                 'Display error message and exit if transmission via scheduled send cannot be initiated
                 MessageBox.Show("Failed to start scheduled transmission", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)

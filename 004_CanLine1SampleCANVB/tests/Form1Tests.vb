@@ -50,6 +50,10 @@ Public Class Form1Tests
     Public Sub C4_IdFilterOnCan2()
         Using w As New Window(New Form1())
             w.Get(Of CheckBox)("chkCAN2_Filter").Checked = True
+            w("txbCAN2_IdFrom") = "1G0"
+            Assert.EndsWith("CAN2 Set ID Filetr Error", w.Dialog(Sub() w.Click("button1")))
+            w.Click("button2")
+            w("txbCAN2_IdFrom") = "100"
             w.Click("button1")
             Assert.True(w.Until(Function() w("txbCan2Status") = "Online"))
             w.Click("button3")
