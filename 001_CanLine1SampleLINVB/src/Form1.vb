@@ -86,6 +86,18 @@ Public Class Form1
         txbRx_D5.Text = ""
         txbRx_D6.Text = ""
         txbRx_D7.Text = ""
+        txbTxCount.Text = ""
+        txbTxCmp_Stat.Text = ""
+        txbTxCmp_ID.Text = ""
+        txbTxCmp_DLC.Text = ""
+        txbTxCmp_D0.Text = ""
+        txbTxCmp_D1.Text = ""
+        txbTxCmp_D2.Text = ""
+        txbTxCmp_D3.Text = ""
+        txbTxCmp_D4.Text = ""
+        txbTxCmp_D5.Text = ""
+        txbTxCmp_D6.Text = ""
+        txbTxCmp_D7.Text = ""
 
         Dim ConfLin As New CLN1.LIN_CONFIG
         ConfLin.BaudRate = CLN1.LIN_RATE._9600
@@ -218,20 +230,24 @@ Public Class Form1
 
         Dim LinTxMsg As New CLN1.LIN_TX_MSG
 
-        ' ID and data bytes are parsed as hex, for example "3F" gives 63. Empty or non-hex text
-        ' throws FormatException, and values above FF throw OverflowException. Neither is caught
-        ' here.
-        LinTxMsg.Id = Convert.ToByte(txbTx_ID.Text, 16)
-        ' DLC is decimal. With MaxLength 1, the accepted range is 0 to 9.
-        LinTxMsg.Dlc = Byte.Parse(txbTx_DLC.Text)
-        LinTxMsg.Data(0) = Convert.ToByte(txbTx_D0.Text, 16)
-        LinTxMsg.Data(1) = Convert.ToByte(txbTx_D1.Text, 16)
-        LinTxMsg.Data(2) = Convert.ToByte(txbTx_D2.Text, 16)
-        LinTxMsg.Data(3) = Convert.ToByte(txbTx_D3.Text, 16)
-        LinTxMsg.Data(4) = Convert.ToByte(txbTx_D4.Text, 16)
-        LinTxMsg.Data(5) = Convert.ToByte(txbTx_D5.Text, 16)
-        LinTxMsg.Data(6) = Convert.ToByte(txbTx_D6.Text, 16)
-        LinTxMsg.Data(7) = Convert.ToByte(txbTx_D7.Text, 16)
+        ' ID and data bytes are parsed as hex, for example "3F" gives 63. Empty or non-hex text,
+        ' or a value above FF, shows an error and sends nothing.
+        Try
+            LinTxMsg.Id = Convert.ToByte(txbTx_ID.Text, 16)
+            ' DLC is decimal. With MaxLength 1, the accepted range is 0 to 9.
+            LinTxMsg.Dlc = Byte.Parse(txbTx_DLC.Text)
+            LinTxMsg.Data(0) = Convert.ToByte(txbTx_D0.Text, 16)
+            LinTxMsg.Data(1) = Convert.ToByte(txbTx_D1.Text, 16)
+            LinTxMsg.Data(2) = Convert.ToByte(txbTx_D2.Text, 16)
+            LinTxMsg.Data(3) = Convert.ToByte(txbTx_D3.Text, 16)
+            LinTxMsg.Data(4) = Convert.ToByte(txbTx_D4.Text, 16)
+            LinTxMsg.Data(5) = Convert.ToByte(txbTx_D5.Text, 16)
+            LinTxMsg.Data(6) = Convert.ToByte(txbTx_D6.Text, 16)
+            LinTxMsg.Data(7) = Convert.ToByte(txbTx_D7.Text, 16)
+        Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is OverflowException OrElse TypeOf ex Is ArgumentException
+            MessageBox.Show("Invalid input." & vbCrLf & "Enter the ID and data in hexadecimal and the DLC in decimal.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            Exit Sub
+        End Try
         LinTxMsg.SumType = If(cmbTx_SumType.Text = "Classic", CLN1.LIN_SUM_TYPE.CLASSIC, CLN1.LIN_SUM_TYPE.ENHANCED)
 
         If Cl1.LinSingleSend(LinTxMsg) <> 0 Then
@@ -250,31 +266,35 @@ Public Class Form1
 
         Dim LinTxMsg As New CLN1.LIN_TX_MSG
 
-        LinTxMsg.Id = Convert.ToByte(txbCycTx_ID.Text, 16)
-        LinTxMsg.Dlc = Byte.Parse(txbCycTx_DLC.Text)
-        LinTxMsg.Data(0) = Convert.ToByte(txbCycTx_D0.Text, 16)
-        LinTxMsg.Data(1) = Convert.ToByte(txbCycTx_D1.Text, 16)
-        LinTxMsg.Data(2) = Convert.ToByte(txbCycTx_D2.Text, 16)
-        LinTxMsg.Data(3) = Convert.ToByte(txbCycTx_D3.Text, 16)
-        LinTxMsg.Data(4) = Convert.ToByte(txbCycTx_D4.Text, 16)
-        LinTxMsg.Data(5) = Convert.ToByte(txbCycTx_D5.Text, 16)
-        LinTxMsg.Data(6) = Convert.ToByte(txbCycTx_D6.Text, 16)
-        LinTxMsg.Data(7) = Convert.ToByte(txbCycTx_D7.Text, 16)
-        LinTxMsg.SumType = If(txbCycTx_SumType.Text = "Classic", CLN1.LIN_SUM_TYPE.CLASSIC, CLN1.LIN_SUM_TYPE.ENHANCED)
+        Try
+            LinTxMsg.Id = Convert.ToByte(txbCycTx_ID.Text, 16)
+            LinTxMsg.Dlc = Byte.Parse(txbCycTx_DLC.Text)
+            LinTxMsg.Data(0) = Convert.ToByte(txbCycTx_D0.Text, 16)
+            LinTxMsg.Data(1) = Convert.ToByte(txbCycTx_D1.Text, 16)
+            LinTxMsg.Data(2) = Convert.ToByte(txbCycTx_D2.Text, 16)
+            LinTxMsg.Data(3) = Convert.ToByte(txbCycTx_D3.Text, 16)
+            LinTxMsg.Data(4) = Convert.ToByte(txbCycTx_D4.Text, 16)
+            LinTxMsg.Data(5) = Convert.ToByte(txbCycTx_D5.Text, 16)
+            LinTxMsg.Data(6) = Convert.ToByte(txbCycTx_D6.Text, 16)
+            LinTxMsg.Data(7) = Convert.ToByte(txbCycTx_D7.Text, 16)
+            LinTxMsg.SumType = If(txbCycTx_SumType.Text = "Classic", CLN1.LIN_SUM_TYPE.CLASSIC, CLN1.LIN_SUM_TYPE.ENHANCED)
 
-        If rdoMaster1.Checked Then
-            ' The cycle/time value is used only for master boxes. MaxLength 4 limits it to 9999
-            ' ms. The box number passed is zero-based.
-            If Cl1.LinSetMasterSendBox(cmbCycTx_BoxNo.SelectedIndex, LinTxMsg, UInt32.Parse(txbCycTx_Time.Text)) <> 0 Then
-                MessageBox.Show("Failed to update master Tx box", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
-                Exit Sub
+            If rdoMaster1.Checked Then
+                ' The cycle/time value is used only for master boxes. MaxLength 4 limits it to 9999
+                ' ms. The box number passed is zero-based.
+                If Cl1.LinSetMasterSendBox(cmbCycTx_BoxNo.SelectedIndex, LinTxMsg, UInt32.Parse(txbCycTx_Time.Text)) <> 0 Then
+                    MessageBox.Show("Failed to update master Tx box", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                    Exit Sub
+                End If
+            ElseIf rdoSlave1.Checked Then
+                If Cl1.LinSetSlaveSendBox(cmbCycTx_BoxNo.SelectedIndex, LinTxMsg) <> 0 Then
+                    MessageBox.Show("Failed to update slave Tx box", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                    Exit Sub
+                End If
             End If
-        ElseIf rdoSlave1.Checked Then
-            If Cl1.LinSetSlaveSendBox(cmbCycTx_BoxNo.SelectedIndex, LinTxMsg) <> 0 Then
-                MessageBox.Show("Failed to update slave Tx box", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
-                Exit Sub
-            End If
-        End If
+        Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is OverflowException OrElse TypeOf ex Is ArgumentException
+            MessageBox.Show("Invalid input." & vbCrLf & "Enter the ID and data in hexadecimal, and the DLC and cycle time in decimal.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        End Try
 
     End Sub
 
@@ -301,7 +321,12 @@ Public Class Form1
             ElseIf rdoSchedule.Checked Then
                 ' Repeat count is read only for scheduled sending. MaxLength 3 limits it to 0 to
                 ' 999, and the label marks 0 as endless.
-                If Cl1.LinStartMasterSimulation2(chk, UInt16.Parse(txbRepeatCount.Text)) <> 0 Then
+                Dim RepeatCount As UInt16
+                If Not UInt16.TryParse(txbRepeatCount.Text, RepeatCount) Then
+                    MessageBox.Show("Invalid input." & vbCrLf & "Enter the repeat count in decimal.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                    Exit Sub
+                End If
+                If Cl1.LinStartMasterSimulation2(chk, RepeatCount) <> 0 Then
                     MessageBox.Show("Failed to start LIN master simulation (scheduled transmission)", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                     Exit Sub
                 End If
