@@ -384,6 +384,9 @@ public class CLN1Tests : IDisposable
         StartCan();
         Assert.Equal(R.OK, cl.LinStart());
         Assert.Equal(R.OK, cl.Close());
+        Assert.Equal(CLN1.CAN_STATUS.BUSOFF, cl.Can1Status);
+        Assert.Equal(CLN1.CAN_STATUS.BUSOFF, cl.Can2Status);
+        Assert.Equal(CLN1.LIN_STATUS.BUSOFF, cl.LinStatus);
         Assert.Equal(R.OK, cl.Open());
         Assert.Equal(R.OK, cl.CanSetConfig(CLN1.CAN_CH.CH1, Conf(CLN1.CAN_MODE.NORMAL)));
         Assert.Equal(R.OK, cl.LinSetConfig(new CLN1.LIN_CONFIG()));
