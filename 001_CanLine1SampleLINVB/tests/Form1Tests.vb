@@ -18,7 +18,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub N1_RunGoesOnline()
+    Public Sub RunGoesOnline()
         Using w = Run()
             Assert.Equal(Color.Lime, w.Get(Of TextBox)("txbLinStatus").BackColor)
             Assert.Equal("USB Driver Open Error", w.Dialog(Sub() w.Click("button1")))
@@ -26,7 +26,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub N2_StopGoesOffline()
+    Public Sub StopGoesOffline()
         Using w = Run()
             w.Click("button2")
             Assert.True(w.Until(Function() w("txbLinStatus") = "Offline"))
@@ -34,7 +34,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub N3_MasterSingleTx()
+    Public Sub MasterSingleTx()
         Using w As New Window(New Form1())
             Assert.StartsWith("Cannot transmit while offline.", w.Dialog(Sub() w.Click("button3")))
             w.Click("button1")
@@ -49,7 +49,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub N4_UpdateMasterBox()
+    Public Sub UpdateMasterBox()
         Using w = Run()
             StoreBox(w, True, 3, "21", "1000")
             w.Click("button9")
@@ -59,7 +59,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub N5_MasterIntervalSendAndStop()
+    Public Sub MasterIntervalSendAndStop()
         Using w = Run()
             StoreBox(w, True, 0, "3F", "20")
             w.Click("button9")
@@ -72,7 +72,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub N6_MasterScheduleSendEnds()
+    Public Sub MasterScheduleSendEnds()
         Using w = Run()
             StoreBox(w, True, 0, "10", "10")
             StoreBox(w, True, 1, "11", "10")
@@ -87,7 +87,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub N7_SlaveSimulationAnswers()
+    Public Sub SlaveSimulationAnswers()
         Using w = Run()
             StoreBox(w, False, 0, "3C", "")
             w.Get(Of RadioButton)("rdoSlave2").Checked = True
@@ -98,7 +98,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub N8_FrameFromAnotherNode()
+    Public Sub FrameFromAnotherNode()
         Using w = Run()
             Dim packet(19) As Byte
             packet(0) = &H7E

@@ -106,7 +106,7 @@ public class CLN1Tests : IDisposable
     }
 
     [Fact]
-    public void L1_OpenAndClose()
+    public void OpenAndClose()
     {
         Assert.Equal(R.OK, cl.Open());
         Assert.True(cl.IsOpen);
@@ -117,7 +117,7 @@ public class CLN1Tests : IDisposable
     }
 
     [Fact]
-    public void L2_ListAdaptersAndOpenBySerial()
+    public void ListAdaptersAndOpenBySerial()
     {
         List<string> ids = new List<string>();
         Assert.Equal(R.OK, cl.GetProductIdList(ref ids));
@@ -128,7 +128,7 @@ public class CLN1Tests : IDisposable
     }
 
     [Fact]
-    public void L3_FirmwareVersion()
+    public void FirmwareVersion()
     {
         string version = "";
         Assert.Equal(R.DEVICE_NOT_OPENED, cl.GetFirmVersion(ref version));
@@ -138,7 +138,7 @@ public class CLN1Tests : IDisposable
     }
 
     [Fact]
-    public void L4_ConfigureCan()
+    public void ConfigureCan()
     {
         Assert.Equal(R.OK, cl.Open());
         Assert.Equal(R.OK, cl.CanSetConfig(CLN1.CAN_CH.CH1, Conf(CLN1.CAN_MODE.NORMAL)));
@@ -150,7 +150,7 @@ public class CLN1Tests : IDisposable
     }
 
     [Fact]
-    public void L5_IdRangeFilter()
+    public void IdRangeFilter()
     {
         Assert.Equal(R.OK, cl.Open());
         CLN1.CAN_ID_FILTER filter = new CLN1.CAN_ID_FILTER { FilterNo = CLN1.CAN_ID_FILTER_NUM, IdType = CLN1.CAN_ID_TYPE.STD, FromID = 0x100, ToID = 0x1FF };
@@ -166,7 +166,7 @@ public class CLN1Tests : IDisposable
     }
 
     [Fact]
-    public void L6_StartAndStopChannels()
+    public void StartAndStopChannels()
     {
         Assert.Equal(R.OK, cl.Open());
         Assert.Equal(R.OK, cl.CanSetConfig(CLN1.CAN_CH.CH2, Conf(CLN1.CAN_MODE.NORMAL)));
@@ -185,7 +185,7 @@ public class CLN1Tests : IDisposable
     }
 
     [Fact]
-    public void L7_SingleSend()
+    public void SingleSend()
     {
         Assert.Equal(R.OK, cl.Open());
         Assert.Equal(R.OK, cl.CanSetConfig(CLN1.CAN_CH.CH1, Conf(CLN1.CAN_MODE.NORMAL)));
@@ -200,7 +200,7 @@ public class CLN1Tests : IDisposable
     }
 
     [Fact]
-    public void L8_ReadMessagesAndDropTheOldest()
+    public void ReadMessagesAndDropTheOldest()
     {
         StartCan();
         Thread.Sleep(20);
@@ -223,7 +223,7 @@ public class CLN1Tests : IDisposable
     }
 
     [Fact]
-    public void L9_PeriodicSendBoxes()
+    public void PeriodicSendBoxes()
     {
         StartCan();
         Assert.Equal(R.PARAMETER_ERROR, cl.CanSetSendBox(CLN1.CAN_CH.CH1, CLN1.CAN_SEND_BOX_NUM, CanMsg(0x10), 10));
@@ -240,7 +240,7 @@ public class CLN1Tests : IDisposable
     }
 
     [Fact]
-    public void L10_ScheduleWithRepeatCount()
+    public void ScheduleWithRepeatCount()
     {
         StartCan();
         Assert.Equal(R.OK, cl.CanSetSendBox(CLN1.CAN_CH.CH2, 0, CanMsg(0x20), 5));
@@ -255,7 +255,7 @@ public class CLN1Tests : IDisposable
     }
 
     [Fact]
-    public void L11_ConfigureStartStopLin()
+    public void ConfigureStartStopLin()
     {
         StartLin();
         Assert.Equal(CLN1.LIN_STATUS.BUSON, cl.LinStatus);
@@ -265,7 +265,7 @@ public class CLN1Tests : IDisposable
     }
 
     [Fact]
-    public void L12_LinSingleSend()
+    public void LinSingleSend()
     {
         Assert.Equal(R.OK, cl.Open());
         Assert.Equal(R.LIN_NOT_STARTED, cl.LinSingleSend(LinMsg(0x12)));
@@ -281,7 +281,7 @@ public class CLN1Tests : IDisposable
     }
 
     [Fact]
-    public void L13_LinMasterPeriodic()
+    public void LinMasterPeriodic()
     {
         StartLin();
         Assert.Equal(R.OK, cl.LinSetMasterSendBox(4, LinMsg(0x04), 10));
@@ -296,7 +296,7 @@ public class CLN1Tests : IDisposable
     }
 
     [Fact]
-    public void L14_LinMasterSchedule()
+    public void LinMasterSchedule()
     {
         StartLin();
         Assert.Equal(R.OK, cl.LinSetMasterSendBox(0, LinMsg(0x01), 5));
@@ -308,7 +308,7 @@ public class CLN1Tests : IDisposable
     }
 
     [Fact]
-    public void L15_LinSlaveAnswers()
+    public void LinSlaveAnswers()
     {
         StartLin();
         Assert.Equal(R.OK, cl.LinSetSlaveSendBox(7, LinMsg(0x3C, CLN1.LIN_SUM_TYPE.ENHANCED)));
@@ -319,7 +319,7 @@ public class CLN1Tests : IDisposable
     }
 
     [Fact]
-    public void L16_LinFramesWithTheirStatus()
+    public void LinFramesWithTheirStatus()
     {
         StartLin();
         for (byte status = 0; status <= 4; status++)
@@ -339,7 +339,7 @@ public class CLN1Tests : IDisposable
     }
 
     [Fact]
-    public void L17_BusStatusReports()
+    public void BusStatusReports()
     {
         StartCan();
         FTDI.InjectPacket(Packet(0xFF, 0, (byte)CLN1.CAN_STATUS.ERR_PASIVE));
@@ -351,7 +351,7 @@ public class CLN1Tests : IDisposable
     }
 
     [Fact]
-    public void L18_OtherErrorMessage()
+    public void OtherErrorMessage()
     {
         StartCan();
         CLN1.CAN_TX_MSG shortData = CanMsg(0x10);

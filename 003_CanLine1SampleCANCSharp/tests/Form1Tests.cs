@@ -98,7 +98,7 @@ public class Form1Tests
     }
 
     [Fact]
-    public void C1_RunGoesOnline()
+    public void RunGoesOnline()
     {
         using (Window w = Run())
         {
@@ -108,7 +108,7 @@ public class Form1Tests
     }
 
     [Fact]
-    public void C2_StopGoesOffline()
+    public void StopGoesOffline()
     {
         using (Window w = Run())
         {
@@ -118,7 +118,7 @@ public class Form1Tests
     }
 
     [Fact]
-    public void C3_SingleTx()
+    public void SingleTx()
     {
         using (Window w = new Window(new Form1()))
         {
@@ -138,7 +138,7 @@ public class Form1Tests
     }
 
     [Fact]
-    public void C4_IdFilterOnCan2()
+    public void IdFilterOnCan2()
     {
         using (Window w = new Window(new Form1()))
         {
@@ -160,7 +160,7 @@ public class Form1Tests
     }
 
     [Fact]
-    public void C5_UpdateTxBox()
+    public void UpdateTxBox()
     {
         using (Window w = Run())
         {
@@ -175,7 +175,7 @@ public class Form1Tests
     }
 
     [Fact]
-    public void C6_IntervalSendAndStop()
+    public void IntervalSendAndStop()
     {
         using (Window w = Run())
         {
@@ -190,7 +190,7 @@ public class Form1Tests
     }
 
     [Fact]
-    public void C7_ScheduleSendEnds()
+    public void ScheduleSendEnds()
     {
         using (Window w = Run())
         {

@@ -16,7 +16,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub C1_RunGoesOnline()
+    Public Sub RunGoesOnline()
         Using w = Run()
             Assert.Equal(Color.Lime, w.Get(Of TextBox)("txbCan2Status").BackColor)
             Assert.Equal("USB Driver Open Error", w.Dialog(Sub() w.Click("button1")))
@@ -24,7 +24,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub C2_StopGoesOffline()
+    Public Sub StopGoesOffline()
         Using w = Run()
             w.Click("button2")
             Assert.True(w.Until(Function() w("txbCan1Status") = "Offline" AndAlso w("txbCan2Status") = "Offline"))
@@ -32,7 +32,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub C3_SingleTx()
+    Public Sub SingleTx()
         Using w As New Window(New Form1())
             Assert.StartsWith("Cannot transmit while offline.", w.Dialog(Sub() w.Click("button3")))
             w.Click("button1")
@@ -47,7 +47,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub C4_IdFilterOnCan2()
+    Public Sub IdFilterOnCan2()
         Using w As New Window(New Form1())
             w.Get(Of CheckBox)("chkCAN2_Filter").Checked = True
             w("txbCAN2_IdFrom") = "1G0"
@@ -67,7 +67,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub C5_UpdateTxBox()
+    Public Sub UpdateTxBox()
         Using w = Run()
             w.Get(Of ComboBox)("cmbCycTx_Ch").SelectedIndex = 1
             w.Get(Of ComboBox)("cmbCycTx2_Ch").SelectedIndex = 1
@@ -80,7 +80,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub C6_IntervalSendAndStop()
+    Public Sub IntervalSendAndStop()
         Using w = Run()
             StoreBox(w, 0, "7FF", "20")
             w.Click("Button5")
@@ -93,7 +93,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub C7_ScheduleSendEnds()
+    Public Sub ScheduleSendEnds()
         Using w = Run()
             StoreBox(w, 0, "100", "10")
             StoreBox(w, 1, "200", "10")
