@@ -621,7 +621,7 @@ namespace CanLine1_NET
                 // length bytes), sent little-endian. For this 4-byte frame, the length is 1.
                 txBuf[1] = (byte)(0xFF & (txBuf.Length - 3));
                 txBuf[2] = (byte)(0xFF & ((txBuf.Length - 3) >> 8));
-                txBuf[3] = (byte)CMD_READ_VER;
+                txBuf[3] = CMD_READ_VER;
 
                 Fftdi.Purge(FTD2XX_NET.FTDI.FT_PURGE.FT_PURGE_RX | FTD2XX_NET.FTDI.FT_PURGE.FT_PURGE_TX);
                 if (FTD2XX_NET.FTDI.FT_STATUS.FT_OK != Fftdi.Write(txBuf, txBuf.Length, ref dwBytesWritten))
@@ -804,8 +804,8 @@ namespace CanLine1_NET
                 txBuf[0] = START_DELIMITER;
                 txBuf[1] = (byte)(0xFF & (txBuf.Length - 3));
                 txBuf[2] = (byte)(0xFF & ((txBuf.Length - 3) >> 8));
-                txBuf[3] = (byte)CMD_CAN_CONFIG;
-                txBuf[4] = (byte)((byte)chNo);
+                txBuf[3] = CMD_CAN_CONFIG;
+                txBuf[4] = (byte)chNo;
                 txBuf[5] = (byte)config.Terminator;
                 txBuf[6] = (byte)config.Mode;
                 CanMode[(byte)chNo] = config.Mode;
@@ -953,13 +953,13 @@ namespace CanLine1_NET
                 txBuf[0] = START_DELIMITER;
                 txBuf[1] = (byte)(0xFF & (txBuf.Length - 3));
                 txBuf[2] = (byte)(0xFF & ((txBuf.Length - 3) >> 8));
-                txBuf[3] = (byte)CMD_CAN_FILTER2;
-                txBuf[4] = (byte)((byte)chNo);
+                txBuf[3] = CMD_CAN_FILTER2;
+                txBuf[4] = (byte)chNo;
                 txBuf[5] = (byte)filter.FilterNo;
-                txBuf[6] = (byte)1;//enable
+                txBuf[6] = 1;//enable
                 txBuf[7] = (byte)filter.IdType;
-                GFuncs.UInt32ToByte((uint)filter.FromID, txBuf, 8);
-                GFuncs.UInt32ToByte((uint)filter.ToID, txBuf, 12);
+                GFuncs.UInt32ToByte(filter.FromID, txBuf, 8);
+                GFuncs.UInt32ToByte(filter.ToID, txBuf, 12);
 
                 Fftdi.Purge(FTD2XX_NET.FTDI.FT_PURGE.FT_PURGE_RX | FTD2XX_NET.FTDI.FT_PURGE.FT_PURGE_TX);
                 if (FTD2XX_NET.FTDI.FT_STATUS.FT_OK != Fftdi.Write(txBuf, txBuf.Length, ref dwBytesWritten))
@@ -1077,10 +1077,10 @@ namespace CanLine1_NET
                 txBuf[0] = START_DELIMITER;
                 txBuf[1] = (byte)(0xFF & (txBuf.Length - 3));
                 txBuf[2] = (byte)(0xFF & ((txBuf.Length - 3) >> 8));
-                txBuf[3] = (byte)CMD_CAN_FILTER;
-                txBuf[4] = (byte)(filter.ChNo);
-                txBuf[5] = (byte)(filter.BankNo);
-                txBuf[6] = (byte)(filter.Can2StartBankNo);
+                txBuf[3] = CMD_CAN_FILTER;
+                txBuf[4] = filter.ChNo;
+                txBuf[5] = filter.BankNo;
+                txBuf[6] = filter.Can2StartBankNo;
                 txBuf[7] = (byte)(filter.Activation ? 1 : 0);
                 txBuf[8] = (byte)(filter.FilterMode);
                 txBuf[9] = (byte)(filter.FilterScale);
@@ -1161,8 +1161,8 @@ namespace CanLine1_NET
                 txBuf[0] = START_DELIMITER;
                 txBuf[1] = (byte)(0xFF & (txBuf.Length - 3));
                 txBuf[2] = (byte)(0xFF & ((txBuf.Length - 3) >> 8));
-                txBuf[3] = (byte)CMD_CAN_START;
-                txBuf[4] = (byte)((byte)chNo);
+                txBuf[3] = CMD_CAN_START;
+                txBuf[4] = (byte)chNo;
 
                 if (FTD2XX_NET.FTDI.FT_STATUS.FT_OK != Fftdi.Write(txBuf, txBuf.Length, ref dwBytesWritten))
                 {
@@ -1213,8 +1213,8 @@ namespace CanLine1_NET
                 txBuf[0] = START_DELIMITER;
                 txBuf[1] = (byte)(0xFF & (txBuf.Length - 3));
                 txBuf[2] = (byte)(0xFF & ((txBuf.Length - 3) >> 8));
-                txBuf[3] = (byte)CMD_CAN_STOP;
-                txBuf[4] = (byte)((byte)chNo);
+                txBuf[3] = CMD_CAN_STOP;
+                txBuf[4] = (byte)chNo;
 
                 if (FTD2XX_NET.FTDI.FT_STATUS.FT_OK != Fftdi.Write(txBuf, txBuf.Length, ref dwBytesWritten))
                 {
@@ -1275,9 +1275,9 @@ namespace CanLine1_NET
                 txBuf[0] = START_DELIMITER;
                 txBuf[1] = (byte)(0xFF & (txBuf.Length - 3));
                 txBuf[2] = (byte)(0xFF & ((txBuf.Length - 3) >> 8));
-                txBuf[3] = (byte)CMD_CAN_SEND;
+                txBuf[3] = CMD_CAN_SEND;
                 txBuf[4] = (byte)chNo;
-                txBuf[5] = (byte)0;//tx box
+                txBuf[5] = 0;//tx box
                 txBuf[6] = (byte)((0xFF) & 0);          //0
                 txBuf[7] = (byte)((0xFF) & (0 >> 8));   //0
                 txBuf[8] = (byte)((0xFF) & (0 >> 16));  //0
@@ -1327,9 +1327,9 @@ namespace CanLine1_NET
                 txBuf[0] = START_DELIMITER;
                 txBuf[1] = (byte)(0xFF & (txBuf.Length - 3));
                 txBuf[2] = (byte)(0xFF & ((txBuf.Length - 3) >> 8));
-                txBuf[3] = (byte)CMD_CAN_SEND;
+                txBuf[3] = CMD_CAN_SEND;
                 txBuf[4] = (byte)chNo;
-                txBuf[5] = (byte)1;//setting
+                txBuf[5] = 1;//setting
                 txBuf[6] = (byte)txBoxNo;
                 GFuncs.UInt32ToByte(time, txBuf, 7);
                 txBuf[11] = (byte)txMsg.IdType;
@@ -1375,7 +1375,7 @@ namespace CanLine1_NET
                 txBuf[0] = START_DELIMITER;
                 txBuf[1] = (byte)(0xFF & (txBuf.Length - 3));
                 txBuf[2] = (byte)(0xFF & ((txBuf.Length - 3) >> 8));
-                txBuf[3] = (byte)CMD_CAN_CYC_START;
+                txBuf[3] = CMD_CAN_CYC_START;
                 txBuf[4] = (byte)(chNo);
                 for (int i = 0; i < CAN_SEND_BOX_NUM; i++)
                 {
@@ -1428,7 +1428,7 @@ namespace CanLine1_NET
                 txBuf[0] = START_DELIMITER;
                 txBuf[1] = (byte)(0xFF & (txBuf.Length - 3));
                 txBuf[2] = (byte)(0xFF & ((txBuf.Length - 3) >> 8));
-                txBuf[3] = (byte)CMD_CAN_CYC_START;
+                txBuf[3] = CMD_CAN_CYC_START;
                 txBuf[4] = (byte)(chNo);
                 for (int i = 0; i < CAN_SEND_BOX_NUM; i++)
                 {
@@ -1474,8 +1474,8 @@ namespace CanLine1_NET
                 txBuf[0] = START_DELIMITER;
                 txBuf[1] = (byte)(0xFF & (txBuf.Length - 3));
                 txBuf[2] = (byte)(0xFF & ((txBuf.Length - 3) >> 8));
-                txBuf[3] = (byte)CMD_CAN_CYC_STOP;
-                txBuf[4] = (byte)((byte)chNo);
+                txBuf[3] = CMD_CAN_CYC_STOP;
+                txBuf[4] = (byte)chNo;
 
                 if (FTD2XX_NET.FTDI.FT_STATUS.FT_OK != Fftdi.Write(txBuf, txBuf.Length, ref dwBytesWritten))
                 {
@@ -1535,7 +1535,7 @@ namespace CanLine1_NET
                 txBuf[0] = START_DELIMITER;
                 txBuf[1] = (byte)(0xFF & (txBuf.Length - 3));
                 txBuf[2] = (byte)(0xFF & ((txBuf.Length - 3) >> 8));
-                txBuf[3] = (byte)CMD_LIN_CONFIG;
+                txBuf[3] = CMD_LIN_CONFIG;
                 txBuf[4] = (byte)(config.BaudRate);
                 txBuf[5] = (byte)(config.PullUpp);
 
@@ -1613,7 +1613,7 @@ namespace CanLine1_NET
                 txBuf[0] = START_DELIMITER;
                 txBuf[1] = (byte)(0xFF & (txBuf.Length - 3));
                 txBuf[2] = (byte)(0xFF & ((txBuf.Length - 3) >> 8));
-                txBuf[3] = (byte)CMD_LIN_START;
+                txBuf[3] = CMD_LIN_START;
 
                 if (FTD2XX_NET.FTDI.FT_STATUS.FT_OK != Fftdi.Write(txBuf, txBuf.Length, ref dwBytesWritten))
                 {
@@ -1649,7 +1649,7 @@ namespace CanLine1_NET
                 txBuf[0] = START_DELIMITER;
                 txBuf[1] = (byte)(0xFF & (txBuf.Length - 3));
                 txBuf[2] = (byte)(0xFF & ((txBuf.Length - 3) >> 8));
-                txBuf[3] = (byte)CMD_LIN_STOP;
+                txBuf[3] = CMD_LIN_STOP;
 
                 if (FTD2XX_NET.FTDI.FT_STATUS.FT_OK != Fftdi.Write(txBuf, txBuf.Length, ref dwBytesWritten))
                 {
@@ -1687,7 +1687,7 @@ namespace CanLine1_NET
                 txBuf[0] = START_DELIMITER;
                 txBuf[1] = (byte)(0xFF & (txBuf.Length - 3));
                 txBuf[2] = (byte)(0xFF & ((txBuf.Length - 3) >> 8));
-                txBuf[3] = (byte)CMD_LIN_SEND;
+                txBuf[3] = CMD_LIN_SEND;
                 txBuf[4] = 0;//master
                 txBuf[5] = 0;//tx box
                 GFuncs.UInt32ToByte(0, txBuf, 6);
@@ -1733,8 +1733,8 @@ namespace CanLine1_NET
                 txBuf[0] = START_DELIMITER;
                 txBuf[1] = (byte)(0xFF & (txBuf.Length - 3));
                 txBuf[2] = (byte)(0xFF & ((txBuf.Length - 3) >> 8));
-                txBuf[3] = (byte)CMD_LIN_SEND;
-                txBuf[4] = (byte)1;//setting
+                txBuf[3] = CMD_LIN_SEND;
+                txBuf[4] = 1;//setting
                 txBuf[5] = (byte)txBoxNo;
                 GFuncs.UInt32ToByte(time, txBuf, 6);
                 txBuf[10] = txMsg.Id;
@@ -1775,8 +1775,8 @@ namespace CanLine1_NET
                 txBuf[0] = START_DELIMITER;
                 txBuf[1] = (byte)(0xFF & (txBuf.Length - 3));
                 txBuf[2] = (byte)(0xFF & ((txBuf.Length - 3) >> 8));
-                txBuf[3] = (byte)CMD_LIN_SEND_START;
-                txBuf[4] = (byte)0;//mode
+                txBuf[3] = CMD_LIN_SEND_START;
+                txBuf[4] = 0;//mode
                 for (int i = 0; i < LIN_SEND_BOX_NUM; i++)
                 {
                     if (i < txBoxNoEnable.Length)
@@ -1823,8 +1823,8 @@ namespace CanLine1_NET
                 txBuf[0] = START_DELIMITER;
                 txBuf[1] = (byte)(0xFF & (txBuf.Length - 3));
                 txBuf[2] = (byte)(0xFF & ((txBuf.Length - 3) >> 8));
-                txBuf[3] = (byte)CMD_LIN_SEND_START;
-                txBuf[4] = (byte)2;//mode
+                txBuf[3] = CMD_LIN_SEND_START;
+                txBuf[4] = 2;//mode
                 for (int i = 0; i < LIN_SEND_BOX_NUM; i++)
                 {
                     if (i < txBoxNoEnable.Length)
@@ -1871,8 +1871,8 @@ namespace CanLine1_NET
                 txBuf[0] = START_DELIMITER;
                 txBuf[1] = (byte)(0xFF & (txBuf.Length - 3));
                 txBuf[2] = (byte)(0xFF & ((txBuf.Length - 3) >> 8));
-                txBuf[3] = (byte)CMD_LIN_SEND;
-                txBuf[4] = (byte)1;//setting
+                txBuf[3] = CMD_LIN_SEND;
+                txBuf[4] = 1;//setting
                 txBuf[5] = (byte)txBoxNo;
                 GFuncs.UInt32ToByte(0, txBuf, 6);
                 txBuf[10] = txMsg.Id;
@@ -1908,8 +1908,8 @@ namespace CanLine1_NET
                 txBuf[0] = START_DELIMITER;
                 txBuf[1] = (byte)(0xFF & (txBuf.Length - 3));
                 txBuf[2] = (byte)(0xFF & ((txBuf.Length - 3) >> 8));
-                txBuf[3] = (byte)CMD_LIN_SEND_START;
-                txBuf[4] = (byte)1;//mode
+                txBuf[3] = CMD_LIN_SEND_START;
+                txBuf[4] = 1;//mode
                 for (int i = 0; i < LIN_SEND_BOX_NUM; i++)
                 {
                     if (i < txBoxNoEnable.Length)
@@ -1951,7 +1951,7 @@ namespace CanLine1_NET
                 txBuf[0] = START_DELIMITER;
                 txBuf[1] = (byte)(0xFF & (txBuf.Length - 3));
                 txBuf[2] = (byte)(0xFF & ((txBuf.Length - 3) >> 8));
-                txBuf[3] = (byte)CMD_LIN_SEND_STOP;
+                txBuf[3] = CMD_LIN_SEND_STOP;
 
                 if (FTD2XX_NET.FTDI.FT_STATUS.FT_OK != Fftdi.Write(txBuf, txBuf.Length, ref dwBytesWritten))
                 {
