@@ -55,7 +55,7 @@ namespace CanLine1_Sample_CAN_CSharp
             cmbTx_Ch.SelectedIndex = 0;
             cmbCycTx_Ch.SelectedIndex = 0;
             cmbCycTx2_Ch.SelectedIndex = 0;
-            for (int i = 0; i < 20; i++)
+            for (int i = 0; i < CLN1.CAN_SEND_BOX_NUM; i++)
             {
                 // The list shows 1..20, but the handlers use SelectedIndex, so the box number
                 // passed to the library is 0..19.
@@ -526,8 +526,8 @@ namespace CanLine1_Sample_CAN_CSharp
              
             // The flag array holds 20 entries, with entry i for box i + 1, in the order set up in
             // the constructor.
-            Boolean[] SendBoxUsedFlg = new Boolean[20];
-            for (int i = 0; i < 20; i++)
+            Boolean[] SendBoxUsedFlg = new Boolean[CLN1.CAN_SEND_BOX_NUM];
+            for (int i = 0; i < CLN1.CAN_SEND_BOX_NUM; i++)
             {
                 SendBoxUsedFlg[i] = chkSendBox[i].Checked;
             }
