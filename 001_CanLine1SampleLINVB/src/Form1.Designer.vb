@@ -79,7 +79,7 @@ Partial Class Form1
         Me.txbCycTx_ID = New System.Windows.Forms.TextBox()
         Me.txbCycTx_DLC = New System.Windows.Forms.TextBox()
         Me.txbCycTx_D0 = New System.Windows.Forms.TextBox()
-        Me.txbCycTx_SumType = New System.Windows.Forms.ComboBox()
+        Me.cmbCycTx_SumType = New System.Windows.Forms.ComboBox()
         Me.txbCycTx_D1 = New System.Windows.Forms.TextBox()
         Me.txbCycTx_D7 = New System.Windows.Forms.TextBox()
         Me.txbCycTx_D2 = New System.Windows.Forms.TextBox()
@@ -544,7 +544,7 @@ Partial Class Form1
         Me.groupBox3.Controls.Add(Me.txbCycTx_ID)
         Me.groupBox3.Controls.Add(Me.txbCycTx_DLC)
         Me.groupBox3.Controls.Add(Me.txbCycTx_D0)
-        Me.groupBox3.Controls.Add(Me.txbCycTx_SumType)
+        Me.groupBox3.Controls.Add(Me.cmbCycTx_SumType)
         Me.groupBox3.Controls.Add(Me.txbCycTx_D1)
         Me.groupBox3.Controls.Add(Me.txbCycTx_D7)
         Me.groupBox3.Controls.Add(Me.txbCycTx_D2)
@@ -730,15 +730,15 @@ Partial Class Form1
         Me.txbCycTx_D0.Text = "11"
         Me.txbCycTx_D0.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'txbCycTx_SumType
+        'cmbCycTx_SumType
         '
-        Me.txbCycTx_SumType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.txbCycTx_SumType.FormattingEnabled = True
-        Me.txbCycTx_SumType.Items.AddRange(New Object() {"Classic", "Enhanced"})
-        Me.txbCycTx_SumType.Location = New System.Drawing.Point(352, 64)
-        Me.txbCycTx_SumType.Name = "txbCycTx_SumType"
-        Me.txbCycTx_SumType.Size = New System.Drawing.Size(80, 23)
-        Me.txbCycTx_SumType.TabIndex = 75
+        Me.cmbCycTx_SumType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbCycTx_SumType.FormattingEnabled = True
+        Me.cmbCycTx_SumType.Items.AddRange(New Object() {"Classic", "Enhanced"})
+        Me.cmbCycTx_SumType.Location = New System.Drawing.Point(352, 64)
+        Me.cmbCycTx_SumType.Name = "cmbCycTx_SumType"
+        Me.cmbCycTx_SumType.Size = New System.Drawing.Size(80, 23)
+        Me.cmbCycTx_SumType.TabIndex = 75
         '
         'txbCycTx_D1
         '
@@ -1592,7 +1592,7 @@ Partial Class Form1
     Private WithEvents txbCycTx_ID As TextBox
     Private WithEvents txbCycTx_DLC As TextBox
     Private WithEvents txbCycTx_D0 As TextBox
-    Private WithEvents txbCycTx_SumType As ComboBox
+    Private WithEvents cmbCycTx_SumType As ComboBox
     Private WithEvents txbCycTx_D1 As TextBox
     Private WithEvents txbCycTx_D7 As TextBox
     Private WithEvents txbCycTx_D2 As TextBox

@@ -34,7 +34,7 @@ Public Class Form1
         ' "Classic" is sent as Enhanced.
         cmbTx_SumType.SelectedIndex = 0
 
-        txbCycTx_SumType.SelectedIndex = 0
+        cmbCycTx_SumType.SelectedIndex = 0
 
         ' The designer lists only "1" to "10". This replaces them with "1" to "20" so every index
         ' 0 to 19 can be chosen. SelectedIndex is then the zero-based box number, so "3" is index
@@ -277,7 +277,7 @@ Public Class Form1
             LinTxMsg.Data(5) = Convert.ToByte(txbCycTx_D5.Text, 16)
             LinTxMsg.Data(6) = Convert.ToByte(txbCycTx_D6.Text, 16)
             LinTxMsg.Data(7) = Convert.ToByte(txbCycTx_D7.Text, 16)
-            LinTxMsg.SumType = If(txbCycTx_SumType.Text = "Classic", CLN1.LIN_SUM_TYPE.CLASSIC, CLN1.LIN_SUM_TYPE.ENHANCED)
+            LinTxMsg.SumType = If(cmbCycTx_SumType.Text = "Classic", CLN1.LIN_SUM_TYPE.CLASSIC, CLN1.LIN_SUM_TYPE.ENHANCED)
 
             If rdoMaster1.Checked Then
                 ' The cycle/time value is used only for master boxes. MaxLength 4 limits it to 9999
