@@ -394,18 +394,18 @@ Public Class Form1
     End Sub
 
     Private Sub button3_Click(sender As Object, e As EventArgs) Handles button3.Click
-        Dim canChMode As CAN_CH
+        Dim canCh As CAN_CH
         Dim canTxMsg As CAN_TX_MSG
         Dim ret As UInt32
 
         ' SelectedIndex is cast straight to CAN_CH, so the item order "CAN1", "CAN2" in the combo
         ' must line up with the CAN_CH values. Form1_Load sets index 0, so the index is never -1
         ' here.
-        canChMode = cmbTx_Ch.SelectedIndex
+        canCh = cmbTx_Ch.SelectedIndex
         ' The offline and silent checks run before any text is parsed, so a rejected send never
         ' reaches the Convert calls.
-        If (canChMode = CAN_CH.CH1 AndAlso Cl1.Can1Status = CAN_STATUS.BUSOFF) OrElse _
-            (canChMode = CAN_CH.CH2 AndAlso Cl1.Can2Status = CAN_STATUS.BUSOFF) Then
+        If (canCh = CAN_CH.CH1 AndAlso Cl1.Can1Status = CAN_STATUS.BUSOFF) OrElse _
+            (canCh = CAN_CH.CH2 AndAlso Cl1.Can2Status = CAN_STATUS.BUSOFF) Then
             'Display error message and exit if a single CAN frame is transmitted in offline state
             MessageBox.Show("Cannot transmit while offline." & vbCrLf & _
                             "Press Run to go online before transmitting.", _
@@ -415,8 +415,8 @@ Public Class Form1
 
         ' Silent mode cannot transmit, so the request is refused on the selected channel only. The
         ' other channel's mode is not checked.
-        If (canChMode = CAN_CH.CH1 AndAlso Cl1.Can1Mode = CAN_MODE.SILENT) OrElse _
-            (canChMode = CAN_CH.CH2 AndAlso Cl1.Can2Mode = CAN_MODE.SILENT) Then
+        If (canCh = CAN_CH.CH1 AndAlso Cl1.Can1Mode = CAN_MODE.SILENT) OrElse _
+            (canCh = CAN_CH.CH2 AndAlso Cl1.Can2Mode = CAN_MODE.SILENT) Then
             'Display error message and exit if a single CAN frame is transmitted in silent mode
             MessageBox.Show("Cannot transmit in silent mode." & vbCrLf & _
                             "Select normal mode in the communication settings to transmit.", _
@@ -446,7 +446,7 @@ Public Class Form1
             Exit Sub
         End Try
 
-        ret = Cl1.CanSingleSend(canChMode, canTxMsg)
+        ret = Cl1.CanSingleSend(canCh, canTxMsg)
         If ret <> 0 Then
             'Display error message and exit if a single CAN frame cannot be transmitted
             MessageBox.Show("Failed to transmit a single CAN frame", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -456,15 +456,15 @@ Public Class Form1
     End Sub
 
     Private Sub button4_Click(sender As Object, e As EventArgs) Handles button4.Click
-        Dim canChMode As CAN_CH
+        Dim canCh As CAN_CH
         Dim canTxMsg As CAN_TX_MSG
         Dim ret As UInt32
 
         ' The same index-to-CAN_CH cast as the single send. This combo is separate from cmbTx_Ch
         ' and cmbCycTx2_Ch.
-        canChMode = cmbCycTx_Ch.SelectedIndex
-        If (canChMode = CAN_CH.CH1 AndAlso Cl1.Can1Status = CAN_STATUS.BUSOFF) OrElse _
-            (canChMode = CAN_CH.CH2 AndAlso Cl1.Can2Status = CAN_STATUS.BUSOFF) Then
+        canCh = cmbCycTx_Ch.SelectedIndex
+        If (canCh = CAN_CH.CH1 AndAlso Cl1.Can1Status = CAN_STATUS.BUSOFF) OrElse _
+            (canCh = CAN_CH.CH2 AndAlso Cl1.Can2Status = CAN_STATUS.BUSOFF) Then
             'Display error message and exit if updating transmission box in offline state
             MessageBox.Show("Cannot transmit while offline." & vbCrLf & _
                             "Press Run to go online before transmitting.", _
@@ -472,8 +472,8 @@ Public Class Form1
             Exit Sub
         End If
 
-        If (canChMode = CAN_CH.CH1 AndAlso Cl1.Can1Mode = CAN_MODE.SILENT) OrElse _
-            (canChMode = CAN_CH.CH2 AndAlso Cl1.Can2Mode = CAN_MODE.SILENT) Then
+        If (canCh = CAN_CH.CH1 AndAlso Cl1.Can1Mode = CAN_MODE.SILENT) OrElse _
+            (canCh = CAN_CH.CH2 AndAlso Cl1.Can2Mode = CAN_MODE.SILENT) Then
             'Display error message and exit if updating transmission box in silent mode
             MessageBox.Show("Cannot transmit in silent mode." & vbCrLf & _
                             "Select normal mode in the communication settings to transmit.", _
@@ -498,7 +498,7 @@ Public Class Form1
             canTxMsg.Data(7) = Convert.ToByte(txbCycTx_D7.Text, 16)
 
             'Send data and Interval is updated in the selected transmission box
-            ret = Cl1.CanSetSendBox(canChMode, cmbCycTx_BoxNo.SelectedIndex, canTxMsg, UInt32.Parse(txbCycTx_Interval.Text))
+            ret = Cl1.CanSetSendBox(canCh, cmbCycTx_BoxNo.SelectedIndex, canTxMsg, UInt32.Parse(txbCycTx_Interval.Text))
         Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is OverflowException OrElse TypeOf ex Is ArgumentException
             MessageBox.Show("Invalid input." & vbCrLf & "Enter the ID and data in hexadecimal, and the DLC and cycle in decimal.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Exit Sub
@@ -511,17 +511,17 @@ Public Class Form1
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
-        Dim canChMode As CAN_CH
+        Dim canCh As CAN_CH
         ' 20 flags, indexed the same way as chkSendBox.
         Dim chkVal(19) As Boolean
         Dim ret As UInt32
 
         'Set channel according to dropdown selection
-        canChMode = cmbCycTx2_Ch.SelectedIndex
+        canCh = cmbCycTx2_Ch.SelectedIndex
 
         'If Run is not pressed, display error
-        If (canChMode = CAN_CH.CH1 AndAlso Cl1.Can1Status = CAN_STATUS.BUSOFF) OrElse _
-            (canChMode = CAN_CH.CH2 AndAlso Cl1.Can2Status = CAN_STATUS.BUSOFF) Then
+        If (canCh = CAN_CH.CH1 AndAlso Cl1.Can1Status = CAN_STATUS.BUSOFF) OrElse _
+            (canCh = CAN_CH.CH2 AndAlso Cl1.Can2Status = CAN_STATUS.BUSOFF) Then
             'Display error message and exit if starting periodic / scheduled transmission in offline state
             MessageBox.Show("Cannot transmit while offline." & vbCrLf & _
                             "Press Run to go online before transmitting.", _
@@ -529,8 +529,8 @@ Public Class Form1
             Exit Sub
         End If
 
-        If (canChMode = CAN_CH.CH1 AndAlso Cl1.Can1Mode = CAN_MODE.SILENT) OrElse _
-            (canChMode = CAN_CH.CH2 AndAlso Cl1.Can2Mode = CAN_MODE.SILENT) Then
+        If (canCh = CAN_CH.CH1 AndAlso Cl1.Can1Mode = CAN_MODE.SILENT) OrElse _
+            (canCh = CAN_CH.CH2 AndAlso Cl1.Can2Mode = CAN_MODE.SILENT) Then
             'Display error message and exit if starting periodic / scheduled transmission in silent mode
             MessageBox.Show("Cannot transmit in silent mode." & vbCrLf & _
                             "Select normal mode in the communication settings to transmit.", _
@@ -548,7 +548,7 @@ Public Class Form1
         ' the form labels 0 as endless. MaxLength 3 caps typed input at 999.
         If rdoInterval.Checked = True Then
             'Transmission via periodic send
-            ret = Cl1.CanStartIntervalSend(canChMode, chkVal)
+            ret = Cl1.CanStartIntervalSend(canCh, chkVal)
             If ret <> 0 Then
                 'Display error message and exit if transmission via periodic send cannot be initiated
                 MessageBox.Show("Failed to start periodic transmission", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -562,7 +562,7 @@ Public Class Form1
                 MessageBox.Show("Invalid input." & vbCrLf & "Enter the repeat count in decimal.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                 Exit Sub
             End If
-            ret = Cl1.CanStartScheduleSend(canChMode, chkVal, repeatCount)
+            ret = Cl1.CanStartScheduleSend(canCh, chkVal, repeatCount)
             If ret <> 0 Then
                 'Display error message and exit if transmission via scheduled send cannot be initiated
                 MessageBox.Show("Failed to start scheduled transmission", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -572,13 +572,13 @@ Public Class Form1
     End Sub
 
     Private Sub button6_Click(sender As Object, e As EventArgs) Handles button6.Click
-        Dim canChMode As CAN_CH
+        Dim canCh As CAN_CH
         Dim ret As UInt32
 
         'Set channel according to dropdown selection
-        canChMode = cmbCycTx2_Ch.SelectedIndex
+        canCh = cmbCycTx2_Ch.SelectedIndex
 
-        ret = Cl1.CanStopSend(canChMode)
+        ret = Cl1.CanStopSend(canCh)
         If ret <> 0 Then
             'Display error message and exit if transmission via periodic / scheduled send cannot be stopped
             MessageBox.Show("Failed to stop periodic / scheduled transmission", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
